@@ -3,7 +3,7 @@ Imports DataDynamics.ActiveReports
 Namespace SongListGenerator
 ''' <summary>
 ''' Song book report; the layout comes from the embedded .rpx and ReportStart then resizes and
-''' restyles it from Config.
+''' restyles it from My.Settings.
 ''' </summary>
 Public Class arSongBook
     Inherits DataDynamics.ActiveReports.ActiveReport
@@ -67,50 +67,50 @@ Public Class arSongBook
     Private Sub arSongBook_ReportStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ReportStart
         ' Plain style: a black artist band with white text and rule lines; with grouping, the
         ' column labels sit on white.
-        If Config.PageUseStandardVisualStyle = False Then
+        If My.Settings.BookVisualStyle <> 0 Then
             lblTitle.BackColor = Color.White
             txtArtist.BackColor = Color.Black
             txtArtist.ForeColor = Color.White
             lineArtist.Visible = True
             lineDetail.Visible = True
-            If Config.BookUseArtistGrouping Then
+            If My.Settings.BookUseArtistGrouping Then
                 Me.ghLabels.BackColor = Color.White
                 txtColumnLabel1.ForeColor = Color.Black : txtColumnLabel2.ForeColor = Color.Black : txtColumnLabel3.ForeColor = Color.Black
             End If
         Else
             ' Equal RGB components give a neutral gray.
-            lblTitle.BackColor = Color.FromArgb(255, Config.GrayLevelDark, Config.GrayLevelDark, Config.GrayLevelDark)
-            txtArtist.BackColor = Color.FromArgb(255, Config.GrayLevelDark, Config.GrayLevelDark, Config.GrayLevelDark)
+            lblTitle.BackColor = Color.FromArgb(255, My.Settings.GrayLevelDark, My.Settings.GrayLevelDark, My.Settings.GrayLevelDark)
+            txtArtist.BackColor = Color.FromArgb(255, My.Settings.GrayLevelDark, My.Settings.GrayLevelDark, My.Settings.GrayLevelDark)
         End If
 
-        Me.PageSettings.PaperWidth = Config.PageSizeWidth
-        Me.PageSettings.PaperHeight = Config.PageSizeHeight
+        Me.PageSettings.PaperWidth = My.Settings.PageSizeWidth
+        Me.PageSettings.PaperHeight = My.Settings.PageSizeHeight
         Me.PageSettings.Gutter = 0
-        Me.PageSettings.Margins.Top = Config.PageMarginTop
-        Me.PageSettings.Margins.Bottom = Config.PageMarginBottom
-        Me.PageSettings.Margins.Left = Config.PageMarginLeft
-        Me.PageSettings.Margins.Right = Config.PageMarginRight
+        Me.PageSettings.Margins.Top = My.Settings.PageMarginTop
+        Me.PageSettings.Margins.Bottom = My.Settings.PageMarginBottom
+        Me.PageSettings.Margins.Left = My.Settings.PageMarginLeft
+        Me.PageSettings.Margins.Right = My.Settings.PageMarginRight
         ' Letter paper with 0.5 margins: 8.5 - (0.5 + 0.5) = 7.5.
-        PrintWidth = Config.PageSizeWidth - (Config.PageMarginLeft + Config.PageMarginRight)
+        PrintWidth = My.Settings.PageSizeWidth - (My.Settings.PageMarginLeft + My.Settings.PageMarginRight)
 
-        Detail.ColumnCount = Config.BookPageColumnCount
+        Detail.ColumnCount = My.Settings.BookPageColumnCount
         ' With 7.5 printable, 2 columns and 0.5 spacing: (7.5 - 0.5) / 2 = 3.5 per column.
         RM = (PrintWidth - ((Detail.ColumnCount - 1) * Detail.ColumnSpacing)) / Detail.ColumnCount
 
         ' The indent is a percentage of the column and only applies under artist headers; 10 on
         ' 3.5 gives LM 0.35 and DCW 3.15.
-        If Config.BookDataIndent = 0 Or (Config.BookUseArtistGrouping = False) Then
+        If My.Settings.BookDataIndent = 0 Or (My.Settings.BookUseArtistGrouping = False) Then
             LM = 0
         Else
-            LM = (Config.BookDataIndent * 0.01) * RM
+            LM = (My.Settings.BookDataIndent * 0.01) * RM
         End If
         DCW = (RM - LM)
 
         Dim ColumWidth(3) As Single
         ' Column widths are percentages of DCW; 60/25/15 fills it exactly.
-        ColumWidth(1) = (Config.BookDataColumn1Width * 0.01) * DCW
-        ColumWidth(2) = (Config.BookDataColumn2Width * 0.01) * DCW
-        ColumWidth(3) = (Config.BookDataColumn3Width * 0.01) * DCW
+        ColumWidth(1) = (My.Settings.BookDataColumn1Width * 0.01) * DCW
+        ColumWidth(2) = (My.Settings.BookDataColumn2Width * 0.01) * DCW
+        ColumWidth(3) = (My.Settings.BookDataColumn3Width * 0.01) * DCW
 
         txtColumnLabel1.Left = LM : txtColumnLabel1.Width = ColumWidth(1) : txtColumn1.Left = LM : txtColumn1.Width = ColumWidth(1)
         txtColumnLabel2.Left = (LM + ColumWidth(1)) : txtColumnLabel2.Width = ColumWidth(2) : txtColumn2.Left = (LM + ColumWidth(1)) : txtColumn2.Width = ColumWidth(2)
@@ -120,7 +120,7 @@ Public Class arSongBook
         ' Detail_BeforePrint.
         sHider.Left = 0 : sHider.Width = LM : sHider.Height = 0
 
-        If Config.PageShowBookType Then
+        If My.Settings.PageShowBookType Then
             ' When hidden, the title has zero width, so Left is half the print width and the
             ' corner messages split the page.
             lblTitle.Left = (PrintWidth - lblTitle.Width) / 2
@@ -136,8 +136,8 @@ Public Class arSongBook
 
         lineDetail.Left = LM : lineDetail.Width = DCW
 
-        If Config.BookUseArtistGrouping Then
-            txtArtist.Font = New Font("Arial", Config.BookFontSize, FontStyle.Bold, GraphicsUnit.Point)
+        If My.Settings.BookUseArtistGrouping Then
+            txtArtist.Font = New Font("Arial", My.Settings.BookFontSize, FontStyle.Bold, GraphicsUnit.Point)
             Me.ghArtist.DataField = "Artist"
             Me.txtArtist.DataField = "Artist"
         Else
@@ -147,27 +147,27 @@ Public Class arSongBook
             Me.ghArtist.DataField = Nothing : Me.ghArtist.Height = 0 : Me.ghArtist.Visible = False : Me.ghArtist.RepeatStyle = DataDynamics.ActiveReports.RepeatStyle.None
         End If
 
-        txtColumnLabel1.Text = Config.BookDataColumn1Field : txtColumn1.DataField = Config.BookDataColumn1Field
-        txtColumnLabel2.Text = Config.BookDataColumn2Field : txtColumn2.DataField = Config.BookDataColumn2Field
-        txtColumnLabel3.Text = Config.BookDataColumn3Field : txtColumn3.DataField = Config.BookDataColumn3Field
+        txtColumnLabel1.Text = My.Settings.BookDataColumn1Field : txtColumn1.DataField = My.Settings.BookDataColumn1Field
+        txtColumnLabel2.Text = My.Settings.BookDataColumn2Field : txtColumn2.DataField = My.Settings.BookDataColumn2Field
+        txtColumnLabel3.Text = My.Settings.BookDataColumn3Field : txtColumn3.DataField = My.Settings.BookDataColumn3Field
 
-        txtColumn1.Alignment = Config.BookDataColumn1Align : txtColumn2.Alignment = Config.BookDataColumn2Align : txtColumn3.Alignment = Config.BookDataColumn3Align
-        txtColumnLabel1.Alignment = Config.BookDataColumn1Align : txtColumnLabel2.Alignment = Config.BookDataColumn2Align : txtColumnLabel3.Alignment = Config.BookDataColumn3Align
+        txtColumn1.Alignment = My.Settings.BookDataColumn1Align : txtColumn2.Alignment = My.Settings.BookDataColumn2Align : txtColumn3.Alignment = My.Settings.BookDataColumn3Align
+        txtColumnLabel1.Alignment = My.Settings.BookDataColumn1Align : txtColumnLabel2.Alignment = My.Settings.BookDataColumn2Align : txtColumnLabel3.Alignment = My.Settings.BookDataColumn3Align
 
-        txtColumnLabel1.Font = New Font("Arial", Config.BookFontSize, FontStyle.Italic, GraphicsUnit.Point)
-        txtColumnLabel2.Font = New Font("Arial", Config.BookFontSize, FontStyle.Italic, GraphicsUnit.Point)
-        txtColumnLabel3.Font = New Font("Arial", Config.BookFontSize, FontStyle.Italic, GraphicsUnit.Point)
-        txtColumn1.Font = New Font("Arial", Config.BookFontSize, FontStyle.Regular, GraphicsUnit.Point)
-        txtColumn2.Font = New Font("Arial", Config.BookFontSize, FontStyle.Regular, GraphicsUnit.Point)
-        txtColumn3.Font = New Font("Arial", Config.BookFontSize, FontStyle.Regular, GraphicsUnit.Point)
+        txtColumnLabel1.Font = New Font("Arial", My.Settings.BookFontSize, FontStyle.Italic, GraphicsUnit.Point)
+        txtColumnLabel2.Font = New Font("Arial", My.Settings.BookFontSize, FontStyle.Italic, GraphicsUnit.Point)
+        txtColumnLabel3.Font = New Font("Arial", My.Settings.BookFontSize, FontStyle.Italic, GraphicsUnit.Point)
+        txtColumn1.Font = New Font("Arial", My.Settings.BookFontSize, FontStyle.Regular, GraphicsUnit.Point)
+        txtColumn2.Font = New Font("Arial", My.Settings.BookFontSize, FontStyle.Regular, GraphicsUnit.Point)
+        txtColumn3.Font = New Font("Arial", My.Settings.BookFontSize, FontStyle.Regular, GraphicsUnit.Point)
 
-        txtColumn1.WordWrap = Config.WordWrapCol1 : txtColumn2.WordWrap = Config.WordWrapCol2 : txtColumn3.WordWrap = Config.WordWrapCol3
-        txtColumn1.MultiLine = Config.WordWrapCol1 : txtColumn2.MultiLine = Config.WordWrapCol2 : txtColumn3.MultiLine = Config.WordWrapCol3
+        txtColumn1.WordWrap = My.Settings.WordWrapCol1 : txtColumn2.WordWrap = My.Settings.WordWrapCol2 : txtColumn3.WordWrap = My.Settings.WordWrapCol3
+        txtColumn1.MultiLine = My.Settings.WordWrapCol1 : txtColumn2.MultiLine = My.Settings.WordWrapCol2 : txtColumn3.MultiLine = My.Settings.WordWrapCol3
 
 
         ' Unused data columns are hidden and zeroed; the last shown column is pushed flush to the
         ' right edge of the page column.
-        Select Case Config.BookDataColumnCount
+        Select Case My.Settings.BookDataColumnCount
             Case 1
                 txtColumnLabel2.Visible = False : txtColumnLabel2.Left = 0 : txtColumnLabel2.Width = 0 : txtColumn2.Visible = False : txtColumn2.Left = 0 : txtColumn2.Width = 0
                 txtColumnLabel3.Visible = False : txtColumnLabel3.Left = 0 : txtColumnLabel3.Width = 0 : txtColumn3.Visible = False : txtColumn3.Left = 0 : txtColumn3.Width = 0
@@ -180,19 +180,19 @@ Public Class arSongBook
                 'Do Nothing
         End Select
 
-        lblUL.Font = New Font(Config.PageULFontName, 12, FontStyle.Bold, GraphicsUnit.Point)
-        lblUR.Font = New Font(Config.PageURFontName, 12, FontStyle.Bold, GraphicsUnit.Point)
+        lblUL.Font = New Font(My.Settings.BookHeaderTextFontLeft, 12, FontStyle.Bold, GraphicsUnit.Point)
+        lblUR.Font = New Font(My.Settings.BookHeaderTextFontRight, 12, FontStyle.Bold, GraphicsUnit.Point)
 
-        lblTitle.Visible = Config.PageShowBookType
-        lblUL.Text = Config.CustomMessageLEFT : lblUR.Text = Config.CustomMessageRIGHT : lblTitle.Text = "Songs by " & Config.BookSortByField
+        lblTitle.Visible = My.Settings.PageShowBookType
+        lblUL.Text = My.Settings.BookHeaderTextLeft : lblUR.Text = My.Settings.BookHeaderTextRight : lblTitle.Text = "Songs by " & My.Settings.BookSortByField
 
-        If Config.PageShowDatePrinted Then
+        If My.Settings.PageShowDatePrinted Then
             lblDate.Text = "Printed  " & Now.ToShortDateString : lblDate.Visible = True
         Else
             lblDate.Visible = False
         End If
 
-        If Config.PageShowPageNumbers Then
+        If My.Settings.PageShowPageNumbers Then
             lblPage.Visible = True : lblOf.Visible = True : lblTotalPages.Visible = True
         Else
             lblPage.Visible = False : lblOf.Visible = False : lblTotalPages.Visible = False
@@ -206,12 +206,12 @@ Public Class arSongBook
     Private Sub arSongBook_PageStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PageStart
         ' Margins swap when PageNumber is odd; the else branch restores them, since page settings
         ' carry over from the previous page.
-        If Config.PageFlipEvenPageMargins And ((Me.PageNumber + 1) Mod 2) = 0 Then
-            Me.PageSettings.Margins.Left = Config.PageMarginRight
-            Me.PageSettings.Margins.Right = Config.PageMarginLeft
+        If My.Settings.PageFlipEvenPageMargins And ((Me.PageNumber + 1) Mod 2) = 0 Then
+            Me.PageSettings.Margins.Left = My.Settings.PageMarginRight
+            Me.PageSettings.Margins.Right = My.Settings.PageMarginLeft
         Else
-            Me.PageSettings.Margins.Left = Config.PageMarginLeft
-            Me.PageSettings.Margins.Right = Config.PageMarginRight
+            Me.PageSettings.Margins.Left = My.Settings.PageMarginLeft
+            Me.PageSettings.Margins.Right = My.Settings.PageMarginRight
         End If
 
         lblPage.Text = "Page  " & Me.PageNumber
@@ -255,10 +255,10 @@ Public Class arSongBook
             ' The count is the length after adding one space, divided by 3 and truncated: 14
             ' characters become 15, giving 5. Above the limit only that number is shown; otherwise
             ' the added space is trimmed back off.
-            If Config.BookLimitVersions Then
+            If My.Settings.BookVersionsLimited Then
                 Me.Fields("Versions").Value += " "
                 Dim temp As Integer = Int(Len(Me.Fields("Versions").Value.ToString) / 3)
-                If temp > Config.BookVersionsLimit Then
+                If temp > My.Settings.BookVersionsLimit Then
                     Me.Fields("Versions").Value = temp.ToString
                 Else
                     Me.Fields("Versions").Value = Trim(Me.Fields("Versions").Value.ToString)
@@ -282,14 +282,14 @@ Public Class arSongBook
     Private Sub Detail_Format(ByVal sender As Object, ByVal e As System.EventArgs) Handles Detail.Format
         ' A new artist restarts shading on white, only when grouping; PreviousArtist still holds
         ' the prior row here.
-        If Me.Fields("Artist").Value <> PreviousArtist And Config.BookUseArtistGrouping Then
+        If Me.Fields("Artist").Value <> PreviousArtist And My.Settings.BookUseArtistGrouping Then
             AlternateLine = False
         End If
 
         ' Shading applies only in the standard style: white, then light gray, alternating.
-        If Config.PageUseStandardVisualStyle Then
+        If My.Settings.BookVisualStyle = 0 Then
             If AlternateLine Then
-                Detail.BackColor = Color.FromArgb(255, Config.GrayLevelLight, Config.GrayLevelLight, Config.GrayLevelLight) : AlternateLine = False
+                Detail.BackColor = Color.FromArgb(255, My.Settings.GrayLevelLight, My.Settings.GrayLevelLight, My.Settings.GrayLevelLight) : AlternateLine = False
             Else
                 Detail.BackColor = Color.White : AlternateLine = True
             End If

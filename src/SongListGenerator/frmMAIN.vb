@@ -8,7 +8,7 @@ Namespace SongListGenerator
 ''' </summary>
 Public Class frmMAIN
 
-    Friend MyReport As arBook
+    Friend MyReport As arSongBook
     Friend BFL As String  ' Bad Files List
     ''' <summary>
     ''' TT, TA and TALB are set only by GetIDTag, or blanked for non-MP3 files under format 2.
@@ -850,7 +850,7 @@ Public Class frmMAIN
         System.Windows.Forms.Application.DoEvents()
         System.Windows.Forms.Application.DoEvents()
         Me.Cursor = Cursors.WaitCursor  ' change mouse cursor to reflect 'app is busy'
-        MyReport = New arBook  ' create a new report
+        MyReport = New arSongBook  ' create a new report
         Dim MyReportViewer As frmReportViewer   ' here is where we'll call the viewer
 
         Dim Filter As String

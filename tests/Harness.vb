@@ -1,0 +1,170 @@
+Imports System.Collections.Concurrent
+Imports System.Collections.ObjectModel
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+''' <summary>
+''' Runs the program's forms for the tests on one UI thread, as the program runs them, and plays
+''' the user at the dialogs and message boxes it opens: each expected dialog gets the handler the
+''' test queued for it, and every message box is recorded in Messages and answered (with the
+''' queued answer, else its first button).
+''' </summary>
+Friend Module Harness
+    Private ReadOnly Work As New BlockingCollection(Of Action)
+    Private ReadOnly Handlers As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private ReadOnly MessageAnswers As New Queue(Of DialogResult)
+    Private ReadOnly Handled As New HashSet(Of Form)
+    Friend ReadOnly Messages As New List(Of String)
+    Private UIThread As Thread
+
+    Friend ReadOnly Property AppFolder As String
+        Get
+            Return Path.GetDirectoryName(GetType(frmMAIN).Assembly.Location)
+        End Get
+    End Property
+
+    ''' <summary>Runs the action on the UI thread and waits for it; its exception is the test's.</summary>
+    Friend Sub OnUI(ByVal action As Action)
+        SyncLock Work
+            If UIThread Is Nothing Then
+                UIThread = New Thread(AddressOf UILoop)
+                UIThread.SetApartmentState(ApartmentState.STA)
+                UIThread.IsBackground = True
+                UIThread.Start()
+            End If
+        End SyncLock
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Dim done As New ManualResetEventSlim
+        Work.Add(Sub()
+                     Try
+                         action()
+                     Catch ex As Exception
+                         failure = ExceptionDispatchInfo.Capture(ex)
+                     Finally
+                         done.Set()
+                     End Try
+                 End Sub)
+        If Not done.Wait(30000) Then Throw New TimeoutException("The UI did not finish: " & String.Join(",", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.GetType().Name & ":" & f.Visible)))
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    Private Sub UILoop()
+        Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
+        AddHandler Application.Idle, AddressOf Poll
+        Do
+            Dim action As Action = Nothing
+            If Work.TryTake(action, 20) Then action() Else Application.DoEvents()
+        Loop
+    End Sub
+
+    ''' <summary>The next form of type T that opens is handed to the handler.</summary>
+    Friend Sub Expect(Of T As Form)(ByVal handler As Action(Of T))
+        SyncLock Handlers
+            Handlers.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) handler(CType(f, T))))
+        End SyncLock
+    End Sub
+
+    ''' <summary>The next message box is answered with this button.</summary>
+    Friend Sub Answer(ByVal result As DialogResult)
+        SyncLock Handlers
+            MessageAnswers.Enqueue(result)
+        End SyncLock
+    End Sub
+
+    ''' <summary>A common dialog (file, folder) is answered OK with this path.</summary>
+    Friend Sub ChooseFile(ByVal fileName As String)
+        Expect(Of Form)(Sub(f) AcceptCommonDialog(f, fileName))
+    End Sub
+
+    Private Sub AcceptCommonDialog(ByVal f As Form, ByVal fileName As String)
+        Dim owner As Object = FindField(f, GetType(CommonDialog))
+        If TypeOf owner Is FileDialog Then CType(owner, FileDialog).FileName = fileName
+        If TypeOf owner Is FolderBrowserDialog Then CType(owner, FolderBrowserDialog).SelectedPath = fileName
+        f.DialogResult = DialogResult.OK
+    End Sub
+
+    Private Function FindField(ByVal target As Object, ByVal fieldType As Type) As Object
+        Dim t As Type = target.GetType()
+        Do While t IsNot Nothing
+            For Each fi As FieldInfo In t.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+                If fieldType.IsAssignableFrom(fi.FieldType) AndAlso fi.GetValue(target) IsNot Nothing Then Return fi.GetValue(target)
+            Next
+            t = t.BaseType
+        Loop
+        Return Nothing
+    End Function
+
+    Private Sub Poll(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If Not f.Visible OrElse Handled.Contains(f) Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                Handled.Add(f)
+                Dim text As String = CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
+                Dim result As DialogResult = DialogResult.OK
+                SyncLock Handlers
+                    Messages.Add(text)
+                    If MessageAnswers.Count > 0 Then result = MessageAnswers.Dequeue() Else If f.AcceptButton IsNot Nothing Then result = CType(f.AcceptButton, Button).DialogResult
+                End SyncLock
+                f.BeginInvoke(New Action(Sub() f.DialogResult = result))
+                Continue For
+            End If
+            Dim common As Boolean = FindField(f, GetType(CommonDialog)) IsNot Nothing
+            SyncLock Handlers
+                For i As Integer = 0 To Handlers.Count - 1
+                    Dim wanted As Type = Handlers(i).Key
+                    If (wanted Is GetType(Form) AndAlso common) OrElse (wanted IsNot GetType(Form) AndAlso wanted.IsInstanceOfType(f)) Then
+                        Dim handler As Action(Of Form) = Handlers(i).Value
+                        Handlers.RemoveAt(i)
+                        Handled.Add(f)
+                        f.BeginInvoke(New Action(Sub() handler(f)))
+                        Exit For
+                    End If
+                Next
+            End SyncLock
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' A fresh start for each test: default settings, no key, no old config, an empty list, no
+    ''' queued answers, and the program's command line as given.
+    ''' </summary>
+    Friend Sub Reset(ParamArray args() As String)
+        OnUI(Sub()
+                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                     f.Dispose()
+                 Next
+                 For Each p As System.Configuration.SettingsProperty In My.Settings.Properties
+                     If p.Attributes.ContainsKey(GetType(System.Configuration.UserScopedSettingAttribute)) Then My.Settings(p.Name) = System.ComponentModel.TypeDescriptor.GetConverter(p.PropertyType).ConvertFromInvariantString(CStr(p.DefaultValue))
+                 Next
+                 File.Delete(Path.Combine(AppFolder, "License_Key.txt"))
+                 File.Delete(Path.Combine(AppFolder, "Config.txt"))
+                 dtFiles = New dsFiles.FilesDataTable
+                 Dim app As Object = My.MyProject.Application
+                 GetType(Microsoft.VisualBasic.ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(app, New ReadOnlyCollection(Of String)(args))
+             End Sub)
+        SyncLock Handlers
+            Handlers.Clear()
+            MessageAnswers.Clear()
+            Messages.Clear()
+        End SyncLock
+    End Sub
+
+    ''' <summary>Shows the main window as the program does at start, and returns it.</summary>
+    Friend Function StartMain(ParamArray args() As String) As frmMAIN
+        Reset(args)
+        Dim main As frmMAIN = Nothing
+        OnUI(Sub()
+                 main = My.MyProject.Forms.frmMAIN
+                 main.Show()
+             End Sub)
+        Return main
+    End Function
+
+    ''' <summary>A new empty folder under the system's temporary folder.</summary>
+    Friend Function NewFolder() As String
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "slg-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Return folder
+    End Function
+End Module
