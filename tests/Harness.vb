@@ -72,28 +72,22 @@ Friend Module Harness
         End SyncLock
     End Sub
 
-    ''' <summary>A common dialog (file, folder) is answered OK with this path.</summary>
+    ''' <summary>The next file or folder dialog is answered OK with this path.</summary>
     Friend Sub ChooseFile(ByVal fileName As String)
         Expect(Of Form)(Sub(f) AcceptCommonDialog(f, fileName))
     End Sub
 
     Private Sub AcceptCommonDialog(ByVal f As Form, ByVal fileName As String)
-        Dim owner As Object = FindField(f, GetType(CommonDialog))
-        If TypeOf owner Is FileDialog Then CType(owner, FileDialog).FileName = fileName
-        If TypeOf owner Is FolderBrowserDialog Then CType(owner, FolderBrowserDialog).SelectedPath = fileName
-        f.DialogResult = DialogResult.OK
+        Dim flags As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
+        Dim owner As Object = f.GetType().GetField("owner", flags).GetValue(f)
+        If TypeOf owner Is FileDialog Then
+            CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(owner), ComboBox).Text = fileName
+            CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(owner), Button).PerformClick()
+        Else
+            CType(owner, FolderBrowserDialog).SelectedPath = fileName
+            GetType(FolderBrowserDialog).GetMethod("OnClickOKButton", flags).Invoke(owner, {Nothing, EventArgs.Empty})
+        End If
     End Sub
-
-    Private Function FindField(ByVal target As Object, ByVal fieldType As Type) As Object
-        Dim t As Type = target.GetType()
-        Do While t IsNot Nothing
-            For Each fi As FieldInfo In t.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-                If fieldType.IsAssignableFrom(fi.FieldType) AndAlso fi.GetValue(target) IsNot Nothing Then Return fi.GetValue(target)
-            Next
-            t = t.BaseType
-        Loop
-        Return Nothing
-    End Function
 
     Private Sub Poll(ByVal sender As Object, ByVal e As EventArgs)
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
@@ -101,15 +95,18 @@ Friend Module Harness
             If f.GetType().Name = "MessageBoxForm" Then
                 Handled.Add(f)
                 Dim text As String = CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
-                Dim result As DialogResult = DialogResult.OK
+                Dim button As Button = CType(f.AcceptButton, Button)
                 SyncLock Handlers
                     Messages.Add(text)
-                    If MessageAnswers.Count > 0 Then result = MessageAnswers.Dequeue() Else If f.AcceptButton IsNot Nothing Then result = CType(f.AcceptButton, Button).DialogResult
+                    If MessageAnswers.Count > 0 Then
+                        Dim wanted As String = MessageAnswers.Dequeue().ToString()
+                        button = f.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = wanted)
+                    End If
                 End SyncLock
-                f.BeginInvoke(New Action(Sub() f.DialogResult = result))
+                f.BeginInvoke(New Action(Sub() button.PerformClick()))
                 Continue For
             End If
-            Dim common As Boolean = FindField(f, GetType(CommonDialog)) IsNot Nothing
+            Dim common As Boolean = f.GetType().DeclaringType Is GetType(CommonDialog)
             SyncLock Handlers
                 For i As Integer = 0 To Handlers.Count - 1
                     Dim wanted As Type = Handlers(i).Key
