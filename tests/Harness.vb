@@ -18,9 +18,13 @@ Friend Module Harness
     Friend ReadOnly Messages As New List(Of String)
     Private UIThread As Thread
 
+    ''' <summary>
+    ''' The folder of the program's exe and the files shipped beside it. Under the test host the
+    ''' program's Application.StartupPath is the test host's folder instead.
+    ''' </summary>
     Friend ReadOnly Property AppFolder As String
         Get
-            Return Path.GetDirectoryName(GetType(frmMAIN).Assembly.Location)
+            Return Path.GetDirectoryName(New Uri(GetType(frmMAIN).Assembly.CodeBase).LocalPath)
         End Get
     End Property
 
@@ -134,8 +138,9 @@ Friend Module Harness
                  For Each p As System.Configuration.SettingsProperty In My.Settings.Properties
                      If p.Attributes.ContainsKey(GetType(System.Configuration.UserScopedSettingAttribute)) Then My.Settings(p.Name) = System.ComponentModel.TypeDescriptor.GetConverter(p.PropertyType).ConvertFromInvariantString(CStr(p.DefaultValue))
                  Next
-                 File.Delete(Path.Combine(AppFolder, "License_Key.txt"))
-                 File.Delete(Path.Combine(AppFolder, "Config.txt"))
+                 My.Settings.Save()
+                 File.Delete(Path.Combine(Application.StartupPath, "License_Key.txt"))
+                 File.Delete(Path.Combine(Application.StartupPath, "Config.txt"))
                  dtFiles = New dsFiles.FilesDataTable
                  Dim app As Object = My.MyProject.Application
                  GetType(Microsoft.VisualBasic.ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(app, New ReadOnlyCollection(Of String)(args))

@@ -1,5 +1,29 @@
+Imports NPOI.HSSF.UserModel
+
 ''' <summary>J3 to J11, J14, J15, J17: the main window's commands on the list.</summary>
 Public Class ListTests
+
+    ''' <summary>Adds the songs through the Add Song(s) dialog, as the user types them.</summary>
+    Private Sub AddSongs(ByVal main As frmMAIN, ParamArray songs()() As String)
+        Expect(Of frmAddSong)(Sub(f)
+                                  For Each song As String() In songs
+                                      f.txtArtist.Text = song(0) : f.txtTitle.Text = song(1) : f.txtDiscID.Text = song(2)
+                                      f.cmdAdd.PerformClick()
+                                  Next
+                                  f.cmdClose.PerformClick()
+                              End Sub)
+        OnUI(Sub() main.cmAddSong.PerformClick())
+    End Sub
+
+    Private Function GridColumn(ByVal main As frmMAIN, ByVal column As Integer) As String()
+        Dim values As New List(Of String)
+        OnUI(Sub()
+                 For Each row As DataGridViewRow In main.ugTitles.Rows
+                     values.Add(CStr(row.Cells(column).Value))
+                 Next
+             End Sub)
+        Return values.ToArray()
+    End Function
 
     <Fact>
     Public Sub SaveThenOpenSlgFileRoundTripsTheList()
@@ -8,22 +32,190 @@ Public Class ListTests
         OnUI(Sub() main.menuSaveSLG.PerformClick())
         Assert.Equal({"No songs to save"}, Messages)
 
-        Expect(Of frmAddSong)(Sub(f)
-                                  f.txtArtist.Text = "ABBA" : f.txtTitle.Text = "Waterloo" : f.txtDiscID.Text = "SC1001"
-                                  f.cmdAdd.PerformClick()
-                                  f.txtTitle.Text = "Mamma Mia" : f.txtDiscID.Text = "PH2002"
-                                  f.cmdAdd.PerformClick()
-                                  f.cmdClose.PerformClick()
-                              End Sub)
-        OnUI(Sub() main.cmAddSong.PerformClick())
-        Assert.Equal("2", main.lblTotal.Text)
-
+        AddSongs(main, {"ABBA", "Waterloo", "SC1001"}, {"ABBA", "Mamma Mia", "PH2002"})
         ChooseFile(file)
         OnUI(Sub() main.menuSaveSLG.PerformClick())
-        Assert.True(IO.File.Exists(file))
 
         ChooseFile(file)
         OnUI(Sub() main.menuOpenSLG.PerformClick())
         Assert.Equal("4", main.lblTotal.Text)
+
+        main = StartMain(file)
+        Assert.Equal({"Mamma Mia", "Waterloo"}, GridColumn(main, 1))
     End Sub
+
+    <Fact>
+    Public Sub ExportsWriteTheGridRows()
+        Dim main As frmMAIN = StartMain()
+        AddSongs(main, {"Queen", "Bohemian Rhapsody", "SC1"}, {"ABBA", "Waterloo", "PH2"})
+        Dim folder As String = NewFolder()
+
+        ChooseFile(Path.Combine(folder, "list.xls"))
+        OnUI(Sub() main.cmdExportExcel.PerformClick())
+        Using stream As New FileStream(Path.Combine(folder, "list.xls"), FileMode.Open)
+            Dim sheet = New HSSFWorkbook(stream).GetSheetAt(0)
+            Assert.Equal("Artist", sheet.GetRow(0).GetCell(0).StringCellValue)
+            Assert.Equal("ABBA", sheet.GetRow(1).GetCell(0).StringCellValue)
+            Assert.Equal("Bohemian Rhapsody", sheet.GetRow(2).GetCell(1).StringCellValue)
+        End Using
+
+        ChooseFile(Path.Combine(folder, "list.csv"))
+        OnUI(Sub() main.cmdExportCSV.PerformClick())
+        Assert.Equal({"""ABBA"",""Waterloo"",""PH2""", """Queen"",""Bohemian Rhapsody"",""SC1"""}, File.ReadAllLines(Path.Combine(folder, "list.csv")))
+        Assert.Empty(Messages)
+    End Sub
+
+    <Fact>
+    Public Sub SortsReorderTheGridAndAreRemembered()
+        Dim main As frmMAIN = StartMain()
+        AddSongs(main, {"Queen", "Another One", "ZZ9"}, {"ABBA", "Waterloo", "AA1"})
+        Assert.Equal({"ABBA", "Queen"}, GridColumn(main, 0))
+
+        OnUI(Sub() main.cmdSortTAD.PerformClick())
+        Assert.Equal({"Another One", "Waterloo"}, GridColumn(main, 1))
+        OnUI(Sub() main.cmdSortD.PerformClick())
+        Assert.Equal({"AA1", "ZZ9"}, GridColumn(main, 2))
+        Assert.Equal("DiscID", My.Settings.GridSortFilter)
+        OnUI(Sub() main.cmdSortATD.PerformClick())
+        Assert.Equal({"ABBA", "Queen"}, GridColumn(main, 0))
+    End Sub
+
+    <Fact>
+    Public Sub AddSongRefusesAnEmptyField()
+        Dim main As frmMAIN = StartMain()
+        AddSongs(main, {"ABBA", "", "SC1"}, {"ABBA", "Waterloo", " "}, {"ABBA", "Waterloo", "SC1"})
+        Assert.Equal(2, Messages.Count)
+        Assert.Equal("1", main.lblTotal.Text)
+    End Sub
+
+    <Fact>
+    Public Sub RemovalFilterRemovesMatchesAndCancelRemovesNothing()
+        Dim main As frmMAIN = StartMain()
+        AddSongs(main, {"ABBA", "Waterloo", "SC1"}, {"Abbacadabra", "Song", "SC2"}, {"Queen", "Innuendo", "SC3"})
+
+        Expect(Of frmFilterSongs)(Sub(f)
+                                      f.cboField.SelectedItem = "Artist" : f.txtSearchText.Text = "abba"
+                                      f.cmdCancel.PerformClick()
+                                  End Sub)
+        OnUI(Sub() main.cmRemoveFilter.PerformClick())
+        Assert.Equal("3", main.lblTotal.Text)
+
+        Expect(Of frmFilterSongs)(Sub(f)
+                                      f.cboField.SelectedItem = "Artist" : f.txtSearchText.Text = "abba"
+                                      f.cmdOK.PerformClick()
+                                  End Sub)
+        OnUI(Sub() main.cmRemoveFilter.PerformClick())
+        Assert.Equal({"Queen"}, GridColumn(main, 0))
+        Assert.Equal({"2 songs removed from list"}, Messages)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteSelectedRemovesTheRowsFromListAndTotal()
+        Dim main As frmMAIN = StartMain()
+        AddSongs(main, {"ABBA", "Waterloo", "SC1"}, {"Queen", "Innuendo", "SC2"}, {"Sting", "Fields", "SC3"})
+        OnUI(Sub()
+                 main.ugTitles.Rows(0).Selected = True
+                 main.ugTitles.Rows(2).Selected = True
+                 main.cmDeleteSongs.PerformClick()
+             End Sub)
+        Assert.Equal("1", main.lblTotal.Text)
+        Assert.Equal({"Queen"}, GridColumn(main, 0))
+        Assert.Equal(1, dtFiles.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub VersionsViewShowsOneRowPerSongWithItsVersions()
+        Dim main As frmMAIN = StartMain()
+        AddSongs(main, {"ABBA", "Waterloo", "SC1001"}, {"abba", "waterloo", "PH2002"}, {"ABBA", "Waterloo", "SC1003"}, {"Queen", "Innuendo", "CB3"})
+
+        OnUI(Sub() main.cmdShowVersions.PerformClick())
+        Assert.Equal({"PH SC", "CB"}, GridColumn(main, 3))
+        Assert.Equal("2", main.lblTotal.Text)
+
+        OnUI(Sub() main.cmdShowVersions.PerformClick())
+        Assert.Equal("4", main.lblTotal.Text)
+    End Sub
+
+    <Fact>
+    Public Sub HelpOpensThePageBesideTheProgram()
+        Dim main As frmMAIN = StartMain()
+        Dim folder As String = NewFolder()
+        Dim opened As String = Path.Combine(folder, "opened")
+        File.WriteAllText(Path.Combine(folder, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > " & opened & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(folder, "xdg-open")).WaitForExit()
+        Dim searchPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", folder & ":" & searchPath)
+        Try
+            OnUI(Sub() main.cmdHelp.PerformClick())
+            For i As Integer = 1 To 50
+                If File.Exists(opened) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+        Finally
+            Environment.SetEnvironmentVariable("PATH", searchPath)
+        End Try
+        Dim page As String = File.ReadAllText(opened).Trim()
+        Assert.Equal(Path.Combine(Application.StartupPath, "help", "index.htm"), page)
+        Assert.Contains("Generate Song List", File.ReadAllText(Path.Combine(AppFolder, "help", "index.htm")))
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsVersionAndLicensee()
+        Dim main As frmMAIN = StartMain()
+        Dim version As String = Nothing, licensee As String = Nothing
+        Expect(Of frmAbout)(Sub(f)
+                                version = f.lblVersion.Text : licensee = f.lblLicensedTo.Text
+                                f.cmdOK.PerformClick()
+                            End Sub)
+        OnUI(Sub() main.cmdAbout.PerformClick())
+        Assert.Equal("Version " & GetType(frmMAIN).Assembly.GetName().Version.ToString(), version)
+        Assert.Equal("Licensed to: Trial Mode", licensee)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingTheWindowSavesTheSettings()
+        Dim main As frmMAIN = StartMain()
+        OnUI(Sub()
+                 main.cmdSortTAD.PerformClick()
+                 main.Close()
+                 My.Settings.Reload()
+             End Sub)
+        Assert.Equal("Title, Artist, DiscID", My.Settings.GridSortFilter)
+        Assert.False(My.Settings.WindowMaximized)
+    End Sub
+
+    <Fact>
+    Public Sub ExitSavesTheSettingsAndEndsTheProgram()
+        Dim home As String = NewFolder()
+        Dim start As New ProcessStartInfo("mono", "SongListGenerator.exe") With {.WorkingDirectory = AppFolder, .UseShellExecute = False}
+        start.EnvironmentVariables("HOME") = home
+        start.EnvironmentVariables("XDG_DATA_HOME") = home
+        Dim program As Process = Process.Start(start)
+        Dim window As String = ""
+        For i As Integer = 1 To 60
+            If window = "" Then window = XDoTool("search --name ""Song List Generator""").Split(CChar(vbLf))(0)
+            If window <> "" AndAlso Directory.GetFiles(home, "user.config", SearchOption.AllDirectories).Any() Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Dim settingsFile As String = Directory.GetFiles(home, "user.config", SearchOption.AllDirectories).Single()
+        Dim startedAt As Date = File.GetLastWriteTime(settingsFile)
+        Threading.Thread.Sleep(1500)
+
+        XDoTool("mousemove --window " & window & " 30 12 click 1")
+        Threading.Thread.Sleep(500)
+        XDoTool("key Up Return")
+
+        Assert.True(program.WaitForExit(20000))
+        Assert.Equal(0, program.ExitCode)
+        Assert.True(File.GetLastWriteTime(settingsFile) > startedAt)
+    End Sub
+
+    Private Function XDoTool(ByVal arguments As String) As String
+        Dim run As New ProcessStartInfo("xdotool", arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using tool As Process = Process.Start(run)
+            Dim output As String = tool.StandardOutput.ReadToEnd()
+            tool.WaitForExit()
+            Return output.Trim()
+        End Using
+    End Function
 End Class

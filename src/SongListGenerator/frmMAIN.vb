@@ -272,6 +272,7 @@ Public Class frmMAIN
         End If
 
         ugTitles.DeleteSelectedRows()
+        dtFiles.AcceptChanges()
         VersionsCalculated = False
         lblTotal.Text = dtFiles.Count.ToString
     End Sub
@@ -300,7 +301,12 @@ Public Class frmMAIN
     End Sub
 
     Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
-        System.Diagnostics.Process.Start(Application.StartupPath & "\help\index.htm")
+        ' Mono cannot open a document by itself, so on Unix the page goes to the desktop's opener.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", Application.StartupPath & "/help/index.htm")
+        Else
+            System.Diagnostics.Process.Start(Application.StartupPath & "\help\index.htm")
+        End If
     End Sub
 
     Private Sub cmdAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAbout.Click
