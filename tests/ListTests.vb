@@ -137,6 +137,25 @@ Public Class ListTests
     End Sub
 
     <Fact>
+    Public Sub VersionsFollowSongsAddedAndRemovedAfterwards()
+        Dim main As frmMAIN = StartMain()
+        AddSongs(main, {"ABBA", "Waterloo", "SC1001"}, {"ABBA", "Waterloo", "PH2002"})
+        OnUI(Sub()
+                 main.cmdShowVersions.PerformClick()
+                 main.cmdShowVersions.PerformClick()
+             End Sub)
+
+        AddSongs(main, {"Queen", "Innuendo", "CB3"})
+        Expect(Of frmFilterSongs)(Sub(f)
+                                      f.cboField.SelectedItem = "DiscID" : f.txtSearchText.Text = "SC1001"
+                                      f.cmdOK.PerformClick()
+                                  End Sub)
+        OnUI(Sub() main.cmRemoveFilter.PerformClick())
+        OnUI(Sub() main.cmdShowVersions.PerformClick())
+        Assert.Equal({"PH", "CB"}, GridColumn(main, 3))
+    End Sub
+
+    <Fact>
     Public Sub HelpOpensThePageBesideTheProgram()
         Dim main As frmMAIN = StartMain()
         Dim folder As String = NewFolder()

@@ -251,6 +251,7 @@ Public Class frmMAIN
         Dim mAddSong As New frmAddSong
 
         mAddSong.ShowDialog(Me)
+        VersionsCalculated = False
         Call ShowData()
     End Sub
 
@@ -738,8 +739,8 @@ Public Class frmMAIN
     End Sub
 
     Private Sub FindVersions()
-        ' The result is cached. Import, delete and opening a file reset the flag so the next call
-        ' recomputes.
+        ' The result is cached. Import, adding, removing, deleting and opening a file reset the flag
+        ' so the next call recomputes.
         If VersionsCalculated Then Exit Sub
 
         lblMessage.Text = "Cleaning Up..."
@@ -930,6 +931,7 @@ Public Class frmMAIN
         lblMessage.Text = "Synchronizing Data..."
         System.Windows.Forms.Application.DoEvents()
         dtFiles.EndLoadData()
+        VersionsCalculated = False
         ugTitles.ResumeSummaryUpdates(True)
         ugTitles.ResumeLayout()
         lblMessage.Text = "Reloading Grid..."
