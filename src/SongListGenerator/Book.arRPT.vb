@@ -204,9 +204,9 @@ Public Class arSongBook
     End Sub
 
     Private Sub arSongBook_PageStart(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.PageStart
-        ' Margins swap when PageNumber is odd; the else branch restores them, since page settings
-        ' carry over from the previous page.
-        If My.Settings.PageFlipEvenPageMargins And ((Me.PageNumber + 1) Mod 2) = 0 Then
+        ' Margins swap on even pages; the else branch restores them, since page settings carry
+        ' over from the previous page.
+        If My.Settings.PageFlipEvenPageMargins And (Me.PageNumber Mod 2) = 0 Then
             Me.PageSettings.Margins.Left = My.Settings.PageMarginRight
             Me.PageSettings.Margins.Right = My.Settings.PageMarginLeft
         Else

@@ -424,11 +424,11 @@ Public Class frmMAIN
                                     TALB = ""
                                 End If
 
-                                ' A missing title or artist adds the file to BFL but not to
-                                ' colBadFiles, so MoveBadFiles never moves these files.
+                                ' A missing title or artist makes the file a bad file.
                                 If TT = "" Or TA = "" Then
                                     BFL &= nItem.FullName & vbNewLine
                                     mBadFileCount += 1
+                                    colBadFiles.Add(nItem.FullName)
                                     Continue For
                                 Else
                                     sTitle = TT

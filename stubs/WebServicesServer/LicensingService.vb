@@ -29,7 +29,7 @@ Namespace WebServicesServer
                 Case "ActivateLicenseV3"
                     Dim message As XmlElement = Soap.Add(result, "ActivateLicenseV3Result")
                     Soap.Add(message, "Succeeded", XmlConvert.ToString(False))
-                    Soap.Add(message, "Message", "Activation refused: this server does not issue licences.")
+                    Soap.Add(message, "Message", "this server does not issue licences.")
                     Soap.Add(message, "ExpDateBin", XmlConvert.ToString(0L))
                     Return "refused key " & KeyName(operation)
                 Case "SL_IsEmailValid"

@@ -122,8 +122,29 @@ Namespace SongListGenerator.com.PriteTro
         Implements WebServicesSoap
         
         Public Sub New()
-            MyBase.New
+            Me.New(ConfiguredEndpoint())
         End Sub
+        
+        ''' <summary>
+        ''' The endpoint is read from the program's configuration file itself: under Mono, once a
+        ''' WebServices proxy has been made, configuration sections are looked up in System.Web's
+        ''' settings, which hold none of the program's client endpoints.
+        ''' </summary>
+        Private Sub New(ByVal endpoint As System.ServiceModel.Configuration.ChannelEndpointElement)
+            MyBase.New(New System.ServiceModel.BasicHttpBinding(), New System.ServiceModel.EndpointAddress(endpoint.Address))
+            ConfiguredSection().Bindings.BasicHttpBinding.Bindings(endpoint.BindingConfiguration).ApplyConfiguration(MyBase.Endpoint.Binding)
+        End Sub
+        
+        Private Shared Function ConfiguredSection() As System.ServiceModel.Configuration.ServiceModelSectionGroup
+            Return System.ServiceModel.Configuration.ServiceModelSectionGroup.GetSectionGroup(System.Configuration.ConfigurationManager.OpenExeConfiguration(System.Configuration.ConfigurationUserLevel.None))
+        End Function
+        
+        Private Shared Function ConfiguredEndpoint() As System.ServiceModel.Configuration.ChannelEndpointElement
+            For Each endpoint As System.ServiceModel.Configuration.ChannelEndpointElement In ConfiguredSection().Client.Endpoints
+                If endpoint.Contract = "com.PriteTro.WebServicesSoap" Then Return endpoint
+            Next
+            Throw New InvalidOperationException("No client endpoint for com.PriteTro.WebServicesSoap in the configuration file.")
+        End Function
         
         Public Sub New(ByVal endpointConfigurationName As String)
             MyBase.New(endpointConfigurationName)
