@@ -270,7 +270,7 @@ LoadLayout(Me.GetType, "Song_List_Generator.arSongBook.rpx")
             Me.lblOf.Visible = False
             Me.lblTotalPages.Visible = False
         End If
-        Me.lblRegisteredTo.Text = RegisteredTo & " "
+        Me.lblRegisteredTo.Text = LicensedTo & " "
 #End Region
 
     End Sub
@@ -337,7 +337,7 @@ LoadLayout(Me.GetType, "Song_List_Generator.arSongBook.rpx")
 
             ' The check runs before the increment, so entries from the 1001st row onward get this
             ' title. Their artist, versions and disc fields are still printed.
-            If CurrentRecord >= 1000 And Registered = False Then Me.Fields("Title").Value = "--- Reached Limit of Trial Version ---"
+            If CurrentRecord >= 1000 And Licensed = False Then Me.Fields("Title").Value = "--- Reached Limit of Trial Version ---"
             CurrentRecord += 1
             eArgs.EOF = False
         Else
