@@ -185,8 +185,16 @@ Namespace SongListGenerator.com.PriteTro
             inValue.Body.AccountName = AccountName
             inValue.Body.Password = Password
             inValue.Body.binData = binData
-            Dim retVal As UploadSLGZipFileResponse = CType(Me,WebServicesSoap).UploadSLGZipFile(inValue)
-            Return retVal.Body.UploadSLGZipFileResult
+            ' Called from the window's thread, Mono's channel can wait for a reply it posts back to
+            ' that same busy thread; the call is made with no synchronization context, then it is put back.
+            Dim windowContext As System.Threading.SynchronizationContext = System.Threading.SynchronizationContext.Current
+            System.Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+            Try
+                Dim retVal As UploadSLGZipFileResponse = CType(Me,WebServicesSoap).UploadSLGZipFile(inValue)
+                Return retVal.Body.UploadSLGZipFileResult
+            Finally
+                System.Threading.SynchronizationContext.SetSynchronizationContext(windowContext)
+            End Try
         End Function
     End Class
     
