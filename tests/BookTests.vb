@@ -4,18 +4,6 @@ Imports DataDynamics.ActiveReports.Document
 ''' <summary>J12, J13: the song book from Generate Song List, its dialog, its pages and its exports.</summary>
 Public Class BookTests
 
-    ''' <summary>Adds songs given as artist, title, disc id, ... through the Add Song(s) dialog.</summary>
-    Private Shared Sub AddSongs(ByVal main As frmMAIN, ParamArray songs As String())
-        Expect(Of frmAddSong)(Sub(f)
-                                  For i As Integer = 0 To songs.Length - 1 Step 3
-                                      f.txtArtist.Text = songs(i) : f.txtTitle.Text = songs(i + 1) : f.txtDiscID.Text = songs(i + 2)
-                                      f.cmdAdd.PerformClick()
-                                  Next
-                                  f.cmdClose.PerformClick()
-                              End Sub)
-        OnUI(Sub() main.cmAddSong.PerformClick())
-    End Sub
-
     ''' <summary>Runs Generate Song List with the book dialog set up by setUp, and returns the viewer it opens.</summary>
     Private Shared Function Generate(ByVal main As frmMAIN, Optional ByVal setUp As Action(Of frmGenerateBook) = Nothing) As frmReportViewer
         Expect(Of frmGenerateBook)(Sub(f)

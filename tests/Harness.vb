@@ -163,6 +163,18 @@ Friend Module Harness
         Return main
     End Function
 
+    ''' <summary>Adds songs given as artist, title, disc id, ... through the Add Song(s) dialog.</summary>
+    Friend Sub AddSongs(ByVal main As frmMAIN, ParamArray songs As String())
+        Expect(Of frmAddSong)(Sub(f)
+                                  For i As Integer = 0 To songs.Length - 1 Step 3
+                                      f.txtArtist.Text = songs(i) : f.txtTitle.Text = songs(i + 1) : f.txtDiscID.Text = songs(i + 2)
+                                      f.cmdAdd.PerformClick()
+                                  Next
+                                  f.cmdClose.PerformClick()
+                              End Sub)
+        OnUI(Sub() main.cmAddSong.PerformClick())
+    End Sub
+
     ''' <summary>A new empty folder under the system's temporary folder.</summary>
     Friend Function NewFolder() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "slg-" & Guid.NewGuid().ToString("N"))

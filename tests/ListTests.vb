@@ -3,18 +3,6 @@ Imports NPOI.HSSF.UserModel
 ''' <summary>J3 to J11, J14, J15, J17: the main window's commands on the list.</summary>
 Public Class ListTests
 
-    ''' <summary>Adds the songs through the Add Song(s) dialog, as the user types them.</summary>
-    Private Sub AddSongs(ByVal main As frmMAIN, ParamArray songs()() As String)
-        Expect(Of frmAddSong)(Sub(f)
-                                  For Each song As String() In songs
-                                      f.txtArtist.Text = song(0) : f.txtTitle.Text = song(1) : f.txtDiscID.Text = song(2)
-                                      f.cmdAdd.PerformClick()
-                                  Next
-                                  f.cmdClose.PerformClick()
-                              End Sub)
-        OnUI(Sub() main.cmAddSong.PerformClick())
-    End Sub
-
     Private Function GridColumn(ByVal main As frmMAIN, ByVal column As Integer) As String()
         Dim values As New List(Of String)
         OnUI(Sub()
@@ -32,7 +20,7 @@ Public Class ListTests
         OnUI(Sub() main.menuSaveSLG.PerformClick())
         Assert.Equal({"No songs to save"}, Messages)
 
-        AddSongs(main, {"ABBA", "Waterloo", "SC1001"}, {"ABBA", "Mamma Mia", "PH2002"})
+        AddSongs(main, "ABBA", "Waterloo", "SC1001", "ABBA", "Mamma Mia", "PH2002")
         ChooseFile(file)
         OnUI(Sub() main.menuSaveSLG.PerformClick())
 
@@ -47,7 +35,7 @@ Public Class ListTests
     <Fact>
     Public Sub ExportsWriteTheGridRows()
         Dim main As frmMAIN = StartMain()
-        AddSongs(main, {"Queen", "Bohemian Rhapsody", "SC1"}, {"ABBA", "Waterloo", "PH2"})
+        AddSongs(main, "Queen", "Bohemian Rhapsody", "SC1", "ABBA", "Waterloo", "PH2")
         Dim folder As String = NewFolder()
 
         ChooseFile(Path.Combine(folder, "list.xls"))
@@ -68,7 +56,7 @@ Public Class ListTests
     <Fact>
     Public Sub SortsReorderTheGridAndAreRemembered()
         Dim main As frmMAIN = StartMain()
-        AddSongs(main, {"Queen", "Another One", "ZZ9"}, {"ABBA", "Waterloo", "AA1"})
+        AddSongs(main, "Queen", "Another One", "ZZ9", "ABBA", "Waterloo", "AA1")
         Assert.Equal({"ABBA", "Queen"}, GridColumn(main, 0))
 
         OnUI(Sub() main.cmdSortTAD.PerformClick())
@@ -83,7 +71,7 @@ Public Class ListTests
     <Fact>
     Public Sub AddSongRefusesAnEmptyField()
         Dim main As frmMAIN = StartMain()
-        AddSongs(main, {"ABBA", "", "SC1"}, {"ABBA", "Waterloo", " "}, {"ABBA", "Waterloo", "SC1"})
+        AddSongs(main, "ABBA", "", "SC1", "ABBA", "Waterloo", " ", "ABBA", "Waterloo", "SC1")
         Assert.Equal(2, Messages.Count)
         Assert.Equal("1", main.lblTotal.Text)
     End Sub
@@ -91,7 +79,7 @@ Public Class ListTests
     <Fact>
     Public Sub RemovalFilterRemovesMatchesAndCancelRemovesNothing()
         Dim main As frmMAIN = StartMain()
-        AddSongs(main, {"ABBA", "Waterloo", "SC1"}, {"Abbacadabra", "Song", "SC2"}, {"Queen", "Innuendo", "SC3"})
+        AddSongs(main, "ABBA", "Waterloo", "SC1", "Abbacadabra", "Song", "SC2", "Queen", "Innuendo", "SC3")
 
         Expect(Of frmFilterSongs)(Sub(f)
                                       f.cboField.SelectedItem = "Artist" : f.txtSearchText.Text = "abba"
@@ -112,7 +100,7 @@ Public Class ListTests
     <Fact>
     Public Sub DeleteSelectedRemovesTheRowsFromListAndTotal()
         Dim main As frmMAIN = StartMain()
-        AddSongs(main, {"ABBA", "Waterloo", "SC1"}, {"Queen", "Innuendo", "SC2"}, {"Sting", "Fields", "SC3"})
+        AddSongs(main, "ABBA", "Waterloo", "SC1", "Queen", "Innuendo", "SC2", "Sting", "Fields", "SC3")
         OnUI(Sub()
                  main.ugTitles.Rows(0).Selected = True
                  main.ugTitles.Rows(2).Selected = True
@@ -126,7 +114,7 @@ Public Class ListTests
     <Fact>
     Public Sub VersionsViewShowsOneRowPerSongWithItsVersions()
         Dim main As frmMAIN = StartMain()
-        AddSongs(main, {"ABBA", "Waterloo", "SC1001"}, {"abba", "waterloo", "PH2002"}, {"ABBA", "Waterloo", "SC1003"}, {"Queen", "Innuendo", "CB3"})
+        AddSongs(main, "ABBA", "Waterloo", "SC1001", "abba", "waterloo", "PH2002", "ABBA", "Waterloo", "SC1003", "Queen", "Innuendo", "CB3")
 
         OnUI(Sub() main.cmdShowVersions.PerformClick())
         Assert.Equal({"PH SC", "CB"}, GridColumn(main, 3))
@@ -139,13 +127,13 @@ Public Class ListTests
     <Fact>
     Public Sub VersionsFollowSongsAddedAndRemovedAfterwards()
         Dim main As frmMAIN = StartMain()
-        AddSongs(main, {"ABBA", "Waterloo", "SC1001"}, {"ABBA", "Waterloo", "PH2002"})
+        AddSongs(main, "ABBA", "Waterloo", "SC1001", "ABBA", "Waterloo", "PH2002")
         OnUI(Sub()
                  main.cmdShowVersions.PerformClick()
                  main.cmdShowVersions.PerformClick()
              End Sub)
 
-        AddSongs(main, {"Queen", "Innuendo", "CB3"})
+        AddSongs(main, "Queen", "Innuendo", "CB3")
         Expect(Of frmFilterSongs)(Sub(f)
                                       f.cboField.SelectedItem = "DiscID" : f.txtSearchText.Text = "SC1001"
                                       f.cmdOK.PerformClick()
