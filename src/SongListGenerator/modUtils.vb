@@ -21,28 +21,15 @@ Module modUtils
         End Get
     End Property
 
-    'Writes a zip holding each of the given files under its own file name (no folders).
-    'With Overwrite = True an existing zip of that name is replaced; with False the files are
-    'added to the existing zip, replacing entries of the same name. Returns False when the zip
+    'Writes a zip holding each of the given files under its own file name (no folders). An
+    'existing zip of that name is replaced when Overwrite is True. Returns False when the zip
     'could not be written.
     Public Function CreateZipFile(ByVal ZipFileName As String, ByVal Overwrite As Boolean, ByVal Files() As String) As Boolean
-        Dim Mode As IO.Compression.ZipArchiveMode = IO.Compression.ZipArchiveMode.Create
         Try
-            If IO.File.Exists(ZipFileName) Then
-                If Overwrite Then
-                    IO.File.Delete(ZipFileName)
-                Else
-                    Mode = IO.Compression.ZipArchiveMode.Update
-                End If
-            End If
-            Using Zip As IO.Compression.ZipArchive = IO.Compression.ZipFile.Open(ZipFileName, Mode)
+            If Overwrite AndAlso IO.File.Exists(ZipFileName) Then IO.File.Delete(ZipFileName)
+            Using Zip As IO.Compression.ZipArchive = IO.Compression.ZipFile.Open(ZipFileName, IO.Compression.ZipArchiveMode.Create)
                 For Each FileName As String In Files
-                    Dim EntryName As String = IO.Path.GetFileName(FileName)
-                    If Mode = IO.Compression.ZipArchiveMode.Update Then
-                        Dim OldEntry As IO.Compression.ZipArchiveEntry = Zip.GetEntry(EntryName)
-                        If OldEntry IsNot Nothing Then OldEntry.Delete()
-                    End If
-                    IO.Compression.ZipFileExtensions.CreateEntryFromFile(Zip, FileName, EntryName, IO.Compression.CompressionLevel.Optimal)
+                    IO.Compression.ZipFileExtensions.CreateEntryFromFile(Zip, FileName, IO.Path.GetFileName(FileName), IO.Compression.CompressionLevel.Optimal)
                 Next
             End Using
             Return True
