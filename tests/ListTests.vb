@@ -106,9 +106,12 @@ Public Class ListTests
                  main.ugTitles.Rows(2).Selected = True
                  main.cmDeleteSongs.PerformClick()
              End Sub)
+        OnUI(Sub() Application.DoEvents())
         Assert.Equal("1", main.lblTotal.Text)
         Assert.Equal({"Queen"}, GridColumn(main, 0))
         Assert.Equal(1, dtFiles.Rows.Count)
+        Assert.Equal(0, main.ugTitles.Selected.Rows.Count)
+        Assert.False(main.cmDeleteSongs.Enabled)
     End Sub
 
     <Fact>

@@ -69,6 +69,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private ReadOnly _selected As Selected
         Private _summarySuspendCount As Integer
         Private _freshBinding As Boolean
+        Private _boundList As ComponentModel.IBindingList
 
         ''' <summary>Raised whenever the set of selected rows changes.</summary>
         Public Event AfterSelectChange As EventHandler(Of AfterSelectChangeEventArgs)
@@ -115,6 +116,18 @@ Namespace Infragistics.Win.UltraWinGrid
         Protected Overrides Sub OnDataSourceChanged(e As EventArgs)
             MyBase.OnDataSourceChanged(e)
             _freshBinding = True
+            If _boundList IsNot Nothing Then RemoveHandler _boundList.ListChanged, AddressOf OnBoundListChanged
+            _boundList = TryCast(DataSource, ComponentModel.IBindingList)
+            If _boundList IsNot Nothing Then AddHandler _boundList.ListChanged, AddressOf OnBoundListChanged
+        End Sub
+
+        ''' <summary>
+        ''' Mono's DataGridView selects the current row again when the bound list resets, as
+        ''' DataTable.AcceptChanges makes it do. This handler runs after the grid's, so a reset
+        ''' leaves nothing selected, as a fresh binding does.
+        ''' </summary>
+        Private Sub OnBoundListChanged(sender As Object, e As ComponentModel.ListChangedEventArgs)
+            If e.ListChangedType = ComponentModel.ListChangedType.Reset Then ClearSelection()
         End Sub
 
         ''' <summary>
