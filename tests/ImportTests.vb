@@ -5,7 +5,7 @@ Public Class ImportTests
     Public Sub ImportFromTheSongsMenuFillsTheGridAndMovesTheFailedFiles()
         Dim main As frmMAIN = Start()
         Dim folder As String = Files(NewFolder(), "SC1001 - ABBA - Waterloo.mp3", "sub/ph2002 - abba - waterloo.zip",
-                                     "SC1003 - Queen - Bohemian_Rhapsody.mp3", "Queen - No Disc.mp3", "cover.jpg")
+                                     "SC1003 - Queen - Bohemian_Rhapsody.mp3", "Queen - No Disc.mp3", "sub/Queen - No Disc.mp3", "cover.jpg")
         Dim moveTo As String = NewFolder()
         Dim clearLocked As Boolean, badList As String = Nothing
         ChooseFile(folder)
@@ -15,6 +15,7 @@ Public Class ImportTests
                                        f.cmdOK.PerformClick()
                                    End Sub)
         Answer(DialogResult.Yes)
+        Answer(DialogResult.No)  ' keep both files of one name
         ChooseFile(moveTo)
         Expect(Of frmBadFiles)(Sub(f)
                                    badList = f.txtBadFiles.Text
@@ -26,8 +27,9 @@ Public Class ImportTests
         Assert.Equal({"ABBA|Waterloo|SC1001|PH SC", "Abba|Waterloo|PH2002|", "Queen|Bohemian Rhapsody|SC1003|SC"}, Grid(main))
         Assert.Equal("3", main.lblTotal.Text)
         Assert.Contains("Queen - No Disc.mp3", badList)
-        Assert.Equal("1 songs moved", Messages.Last())
+        Assert.Equal("2 songs moved", Messages.Last())
         Assert.True(File.Exists(Path.Combine(moveTo, "Queen - No Disc.mp3")))
+        Assert.Single(Directory.GetFiles(folder, "Queen - No Disc.mp3", SearchOption.AllDirectories))
 
         Dim shownPath As String = Nothing
         Expect(Of frmImportTitles)(Sub(f)

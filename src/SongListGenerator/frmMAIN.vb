@@ -962,7 +962,11 @@ Public Class frmMAIN
             lbl2.Text = sF
             Application.DoEvents()
             ' Shell dialogs may ask about overwrites. DoNothing means a user cancel raises no
-            ' exception. T counts attempted moves.
+            ' exception. T counts attempted moves. Mono has no shell dialog and would replace a file
+            ' of the same name without asking, so under Mono the user is asked first.
+            If Environment.OSVersion.Platform = PlatformID.Unix AndAlso System.IO.File.Exists(sMoveBadFilesPath & "\" & sF) Then
+                If MsgBox("The folder already holds a file named " & sF & ".  Replace it?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Replace File") = MsgBoxResult.No Then Continue For
+            End If
             My.Computer.FileSystem.MoveFile(S, sMoveBadFilesPath & "\" & sF, FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
         Next
 
