@@ -175,6 +175,29 @@ Friend Module Harness
         OnUI(Sub() main.cmAddSong.PerformClick())
     End Sub
 
+    ''' <summary>
+    ''' Clicks on the UI thread with a logging xdg-open first on the PATH, and returns what the
+    ''' program handed to it.
+    ''' </summary>
+    Friend Function OpenedBy(ByVal click As Action) As String
+        Dim folder As String = NewFolder()
+        Dim opened As String = Path.Combine(folder, "opened")
+        File.WriteAllText(Path.Combine(folder, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > " & opened & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(folder, "xdg-open")).WaitForExit()
+        Dim searchPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", folder & ":" & searchPath)
+        Try
+            OnUI(click)
+            For i As Integer = 1 To 50
+                If File.Exists(opened) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+        Finally
+            Environment.SetEnvironmentVariable("PATH", searchPath)
+        End Try
+        Return File.ReadAllText(opened).Trim()
+    End Function
+
     ''' <summary>A new empty folder under the system's temporary folder.</summary>
     Friend Function NewFolder() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "slg-" & Guid.NewGuid().ToString("N"))

@@ -54,6 +54,24 @@ Public Class ListTests
     End Sub
 
     <Fact>
+    Public Sub ExcelExportTakesAFullSheetAndRefusesOneRowMore()
+        Dim folder As String = NewFolder()
+        Dim list As String = Path.Combine(folder, "full.slg")
+        File.WriteAllText(list, "<dsFiles>" & String.Concat(Enumerable.Range(0, 65535).Select(Function(i) "<Files><Artist>A" & i & "</Artist></Files>")) & "</dsFiles>")
+        Dim main As frmMAIN = StartMain(list)
+        ChooseFile(Path.Combine(folder, "full.xls"))
+        OnUI(Sub() main.cmdExportExcel.PerformClick())
+        Assert.Empty(Messages)
+        Using stream As New FileStream(Path.Combine(folder, "full.xls"), FileMode.Open)
+            Assert.Equal(65535, New HSSFWorkbook(stream).GetSheetAt(0).LastRowNum)
+        End Using
+
+        AddSongs(main, "ABBA", "Waterloo", "SC1")
+        OnUI(Sub() main.cmdExportExcel.PerformClick())
+        Assert.StartsWith("Can't export more than 65,535 rows", Messages.Single())
+    End Sub
+
+    <Fact>
     Public Sub SortsReorderTheGridAndAreRemembered()
         Dim main As frmMAIN = StartMain()
         AddSongs(main, "Queen", "Another One", "ZZ9", "ABBA", "Waterloo", "AA1")
@@ -149,22 +167,7 @@ Public Class ListTests
     <Fact>
     Public Sub HelpOpensThePageBesideTheProgram()
         Dim main As frmMAIN = StartMain()
-        Dim folder As String = NewFolder()
-        Dim opened As String = Path.Combine(folder, "opened")
-        File.WriteAllText(Path.Combine(folder, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > " & opened & vbLf)
-        Process.Start("chmod", "+x " & Path.Combine(folder, "xdg-open")).WaitForExit()
-        Dim searchPath As String = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", folder & ":" & searchPath)
-        Try
-            OnUI(Sub() main.cmdHelp.PerformClick())
-            For i As Integer = 1 To 50
-                If File.Exists(opened) Then Exit For
-                Threading.Thread.Sleep(100)
-            Next
-        Finally
-            Environment.SetEnvironmentVariable("PATH", searchPath)
-        End Try
-        Dim page As String = File.ReadAllText(opened).Trim()
+        Dim page As String = OpenedBy(Sub() main.cmdHelp.PerformClick())
         Assert.Equal(Path.Combine(Application.StartupPath, "help", "index.htm"), page)
         Assert.Contains("Generate Song List", File.ReadAllText(Path.Combine(AppFolder, "help", "index.htm")))
     End Sub

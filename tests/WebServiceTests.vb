@@ -166,6 +166,14 @@ Public Class WebServiceTests
     End Sub
 
     <Fact>
+    Public Sub PurchaseOpensThePricingPageAndTheUploadScreenStaysOpen()
+        Reset()
+        Dim form As frmSLupload = ShowUpload()
+        Assert.Equal("http://www.karaokebookshelf.example/pricing.aspx", OpenedBy(Sub() form.cmdPurchaseSubscription.PerformClick()))
+        Assert.True(form.Visible)
+    End Sub
+
+    <Fact>
     Public Sub UploadRefusesUnknownEmailWrongPasswordAndExpiredSubscription()
         Reset()
         dtFiles.Rows.Add("ABBA", "Waterloo", "SC1001", Nothing)

@@ -137,7 +137,7 @@ Public Class frmMAIN
 
         ' The .xls format allows 65,536 rows per sheet, one of which is the header. The check uses
         ' the grid's current rows, so the versions view can fit where the full list cannot.
-        If ugTitles.Rows.Count >= 65535 Then
+        If ugTitles.Rows.Count > 65535 Then
             MsgBox("Can't export more than 65,535 rows to Excel®.  If you are working with karaoke tracks, try toggling on the versions column to help reduce the row count.", MsgBoxStyle.Exclamation, "Excel® Limitation Hit")
             Exit Sub
         End If
