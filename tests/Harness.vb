@@ -132,6 +132,7 @@ Friend Module Harness
     ''' </summary>
     Friend Sub Reset(ParamArray args() As String)
         OnUI(Sub()
+                 setfsuid(0)
                  For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
                      f.Dispose()
                  Next
@@ -197,6 +198,16 @@ Friend Module Harness
         End Try
         Return File.ReadAllText(opened).Trim()
     End Function
+
+    Private Declare Function setfsuid Lib "libc" (ByVal fsuid As Integer) As Integer
+
+    ''' <summary>
+    ''' On the UI thread: its file access is from then on checked as the user nobody's, since root,
+    ''' who runs the tests, may read and write in any folder. Reset makes it root's again.
+    ''' </summary>
+    Friend Sub FileAccessAsNobody()
+        setfsuid(65534)
+    End Sub
 
     ''' <summary>A new empty folder under the system's temporary folder.</summary>
     Friend Function NewFolder() As String

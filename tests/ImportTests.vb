@@ -129,6 +129,17 @@ Public Class ImportTests
         Assert.Empty(Grid(main))
         Import(main, folder, Sub(f) f.dtpDate.Value = Date.Today.AddDays(-1))
         Assert.Equal(5, Grid(main).Length)
+
+        ' A sub-folder that can't be read is passed over.
+        Files(folder, "locked/SC6 - Abba - Chiquitita.mp3")
+        Process.Start("chmod", "000 " & Path.Combine(folder, "locked")).WaitForExit()
+        Expect(Of frmImportTitles)(Sub(f)
+                                       f.cmdOK.PerformClick()
+                                       FileAccessAsNobody()
+                                   End Sub)
+        OnUI(Sub() main.cmdImport.PerformClick())
+        Assert.Equal(5, Grid(main).Length)
+        Assert.True(main.ToolStrip1.Enabled)
     End Sub
 
     <Fact>

@@ -30,6 +30,16 @@ Public Class ListTests
 
         main = StartMain(file)
         Assert.Equal({"Mamma Mia", "Waterloo"}, GridColumn(main, 1))
+
+        ' A folder of root's, where nobody may write.
+        ChooseFile(Path.Combine(NewFolder(), "list.slg"))
+        OnUI(Sub()
+                 FileAccessAsNobody()
+                 main.menuSaveSLG.PerformClick()
+             End Sub)
+        Assert.Equal("An error occurred while saving the list.  The operation could not complete.", Messages.Last())
+        Assert.False(main.panelProgress.Visible)
+        Assert.True(main.ToolStrip1.Enabled)
     End Sub
 
     <Fact>
@@ -51,6 +61,17 @@ Public Class ListTests
         OnUI(Sub() main.cmdExportCSV.PerformClick())
         Assert.Equal({"""ABBA"",""Waterloo"",""PH2""", """Queen"",""Bohemian Rhapsody"",""SC1"""}, File.ReadAllLines(Path.Combine(folder, "list.csv")))
         Assert.Empty(Messages)
+
+        ' A folder of root's, where nobody may write.
+        main = StartMain()
+        AddSongs(main, "Queen", "Bohemian Rhapsody", "SC1")
+        ChooseFile(Path.Combine(folder, "other.csv"))
+        OnUI(Sub()
+                 FileAccessAsNobody()
+                 main.cmdExportCSV.PerformClick()
+             End Sub)
+        Assert.Equal({"An error occured while exporting to CSV.  The operation could not complete."}, Messages)
+        Assert.True(main.ToolStrip1.Enabled)
     End Sub
 
     <Fact>

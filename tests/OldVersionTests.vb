@@ -1,4 +1,7 @@
-''' <summary>J1: the earlier version's Config.txt, read into the settings at start and deleted.</summary>
+''' <summary>
+''' J1: the earlier version's Config.txt, read into the settings at start and deleted; the earlier
+''' version's book dialog.
+''' </summary>
 Public Class OldVersionTests
 
     <Fact>
@@ -66,5 +69,24 @@ Public Class OldVersionTests
              End Sub)
         Assert.Equal("C:\Karaoke Songs", My.Settings.ImportPath)
         Assert.True(File.Exists(configFile))
+    End Sub
+
+    <Fact>
+    Public Sub EarlierBookDialogsPresetsSetTheirColumns()
+        Reset()
+        Dim shown As New List(Of String)
+        OnUI(Sub()
+                 Song_List_Generator.modMain.LoadConfig()
+                 For Each preset As Integer In {7, 3}
+                     Song_List_Generator.modMain.Config.BookPreset = preset
+                     Song_List_Generator.modMain.Config.BookFontSize = 0
+                     Dim book As New Song_List_Generator.frmGenerateBook
+                     book.Show()
+                     shown.Add(book.ddlPageColumnCount.Text & " " & book.ddlFontSize.Text & " " & book.panelDC3.Visible)
+                     book.cmdGenerate.PerformClick()
+                 Next
+             End Sub)
+        Assert.Equal({"4 7 False", "1 11 True"}, shown)
+        Assert.Equal(3, Song_List_Generator.modMain.Config.BookDataColumnCount)
     End Sub
 End Class

@@ -177,14 +177,25 @@ Public Class WebServiceTests
     Public Sub UploadRefusesUnknownEmailWrongPasswordAndExpiredSubscription()
         Reset()
         dtFiles.Rows.Add("ABBA", "Waterloo", "SC1001", Nothing)
-        Using server As New StandIn("1.0", "joe@example.com" & vbTab & "secret" & vbTab & "Joe1" & vbTab & "2000-01-01")
+        Using server As New StandIn("1.0", "joe@example.com" & vbTab & "secret" & vbTab & "Joe1" & vbTab & "2000-01-01",
+                                           "amy@example.com" & vbTab & "pw" & vbTab & "Amy1" & vbTab & "2099-12-31")
             Dim form As frmSLupload = ShowUpload()
             Login(form, "nobody@example.com", "secret")
             Login(form, "joe@example.com", "wrong")
             Assert.False(form.cmdUpload.Enabled)
             Login(form, "joe@example.com", "secret")
             OnUI(Sub() form.cmdUpload.PerformClick())
-            Assert.Equal({"Invalid Email address.  The email address was not found in the customer database.", "Incorrect Login password.", "Subscription expired or non-existent"}, Messages)
+
+            ' The list can't be written where a folder takes its file's name.
+            Dim blocked As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "Amy1.slg")).FullName
+            Try
+                form = ShowUpload()
+                Login(form, "amy@example.com", "pw")
+                OnUI(Sub() form.cmdUpload.PerformClick())
+            Finally
+                Directory.Delete(blocked)
+            End Try
+            Assert.Equal({"Invalid Email address.  The email address was not found in the customer database.", "Incorrect Login password.", "Subscription expired or non-existent", "Error creating XML output file"}, Messages)
             Assert.Empty(Directory.GetFiles(Path.Combine(server.Data, "uploads")))
         End Using
     End Sub

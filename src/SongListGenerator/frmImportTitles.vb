@@ -104,9 +104,8 @@ Public Class frmImportTitles
 
     Private Sub cmdBrowse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdBrowse.Click
         Me.FolderBrowserDialog1.SelectedPath = My.Settings.ImportPath
-        ' The dialog result is not checked. After Cancel, SelectedPath still holds the saved path,
-        ' and that goes into lblPath.
-        Me.FolderBrowserDialog1.ShowDialog()
+        ' Cancel keeps the folder already chosen.
+        If Me.FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         If Me.FolderBrowserDialog1.SelectedPath = "" Then Exit Sub
         Me.lblPath.Text = Me.FolderBrowserDialog1.SelectedPath
 

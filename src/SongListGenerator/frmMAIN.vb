@@ -126,9 +126,10 @@ Public Class frmMAIN
             If System.IO.File.Exists(sfdSLG.FileName) Then Kill(sfdSLG.FileName)
             System.Windows.Forms.Application.DoEvents()
             dtFiles.WriteXml(sfdSLG.FileName)
-            panelProgress.Hide()
         Catch ex As Exception
+            MsgBox("An error occurred while saving the list.  The operation could not complete.", MsgBoxStyle.Critical, "Save Error")
         End Try
+        panelProgress.Hide()
 
     End Sub
 
@@ -190,16 +191,16 @@ Public Class frmMAIN
 
         Dim strFile As String = SaveFileDialogCSV.FileName
 
-        If System.IO.File.Exists(strFile) Then System.IO.File.Delete(strFile)
-
         Dim mRow As Integer
         Dim myArray(2) As Object
 
-        ' File number 1 is fixed. WriteLine writes each value comma-separated, with strings
-        ' quoted.
-        FileOpen(1, strFile, OpenMode.Output, OpenAccess.Write)
-
         Try
+            If System.IO.File.Exists(strFile) Then System.IO.File.Delete(strFile)
+
+            ' File number 1 is fixed. WriteLine writes each value comma-separated, with strings
+            ' quoted.
+            FileOpen(1, strFile, OpenMode.Output, OpenAccess.Write)
+
             For mRow = 0 To ugTitles.Rows.Count - 1
                 ProgressBar1.Value = mRow + 1
 
@@ -392,7 +393,13 @@ Public Class frmMAIN
             Application.DoEvents()
             ' Maximum counts folders as well as files, but the value only advances per file, so it
             ' never goes past Maximum.
-            ProgressBar1.Maximum = mFolder.GetFileSystemInfos.Length
+            Try
+                ProgressBar1.Maximum = mFolder.GetFileSystemInfos.Length
+            Catch ex As UnauthorizedAccessException
+                ' A folder that can't be read is passed over.
+                mFolders.Remove(1)
+                Continue Do
+            End Try
             lblMessage.Text = "Parsing Song Information..."
             panelProgress.Refresh()
             Application.DoEvents()
@@ -410,7 +417,7 @@ Public Class frmMAIN
                     If My.Settings.ImportAutoConvertUnderscores Then sFile = Replace(sFile, "_", " ")
                     sFileType = UCase(Mid(nItem.Extension, 2))
 
-                    If InStr("AAC AIF AIFC AIFF AIFR AVI BIN DAT DIVX FLAC FLV GVI KAR KFN KMA KMF KOK M4A M4P MID MOV MP2 MP2A MP3 MP4 MPG MPEG OGG OTS RA RAM ST3 VOB WAV WAVE WMA WMV ZIP", sFileType) Then  ' if it's not an even remotely playable file, then exit it
+                    If InStr(" AAC AIF AIFC AIFF AIFR AVI BIN DAT DIVX FLAC FLV GVI KAR KFN KMA KMF KOK M4A M4P MID MOV MP2 MP2A MP3 MP4 MPG MPEG OGG OTS RA RAM ST3 VOB WAV WAVE WMA WMV ZIP ", " " & sFileType & " ") Then  ' if it's not an even remotely playable file, then exit it
                         sFile = Mid(sFile, 1, sFile.Length - nItem.Extension.Length)
                         Select Case My.Settings.ImportTitleFormat
                             Case Is = 2

@@ -173,6 +173,7 @@ Public Class frmSLupload
         Catch ex As Exception
             Cursor = Cursors.Default
             MsgBox("Error creating XML output file")
+            Exit Sub
         End Try
 
         lblProgress.Text = "Compressing XML stream for transport..."

@@ -10,7 +10,9 @@ Module modUtils
             Return ""
         End Try
         sr = New IO.StreamReader(response.GetResponseStream)
-        Return sr.ReadToEnd()
+        DownloadFile = sr.ReadToEnd()
+        sr.Close()
+        response.Close()
     End Function
 
     'The folder for temporary files, without a trailing separator, so callers can write

@@ -304,7 +304,7 @@ Public Class frmGenerateBook
                 cbGroupArtist.Checked = False
                 cbUseUniqueSongs.Checked = True
 
-                ddlDataColumnCount.SelectedIndex = 1
+                ddlDataColumnCount.SelectedIndex = 2
                 ShowVisibleDataColumns()
 
                 ddlDataColumn1Field.Text = "Title"
@@ -331,7 +331,7 @@ Public Class frmGenerateBook
                 cbGroupArtist.Checked = False
                 cbUseUniqueSongs.Checked = True
 
-                ddlDataColumnCount.SelectedIndex = 1
+                ddlDataColumnCount.SelectedIndex = 2
                 ShowVisibleDataColumns()
 
                 ddlDataColumn1Field.Text = "Title"
@@ -390,8 +390,8 @@ Public Class frmGenerateBook
                 cbVersionLimiter.Checked = False
                 ddlVersionsLimit.Text = 0
             Case 7
-                ddlPageColumnCount.Text = 3
-                ddlFontSize.Text = 9
+                ddlPageColumnCount.Text = 4
+                ddlFontSize.Text = 7
 
                 ddlSort.SelectedIndex = 0
                 cbGroupArtist.Enabled = True
