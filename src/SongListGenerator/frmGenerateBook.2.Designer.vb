@@ -1,6 +1,0 @@
-Namespace SongListGenerator
-Partial Class frmGenerateBook
-    Inherits System.Windows.Forms.Form
-
-End Class
-End Namespace
