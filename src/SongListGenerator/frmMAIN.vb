@@ -280,8 +280,6 @@ Public Class frmMAIN
     End Sub
 
     Private Sub cmdShowVersions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdShowVersions.Click
-        Const True1 As Boolean = True
-
         ' Checked is flipped in code. The new state selects the branch below.
         cmdShowVersions.Checked = Not cmdShowVersions.Checked
 
@@ -290,7 +288,7 @@ Public Class frmMAIN
                 Me.Cursor = Cursors.WaitCursor
                 Call ShowData()
                 Me.Cursor = Cursors.Default
-            Case Is = True1
+            Case Is = True
                 Me.Cursor = Cursors.WaitCursor
                 Call FindVersions()
                 Call ShowData()
@@ -342,25 +340,19 @@ Public Class frmMAIN
         Dim mFolders As New Collection
         Dim mProcessing As New Collection
 
-        Dim mFiles As Long = 0
+        Dim mPos As Long = 0
         Dim mItemCount As Long = 0
-        Dim mCount As Long = 0
         Dim mTemp As Long = 0
         Dim mBadFileCount As Long = 0
         Dim mNum As Long = 0
-        Dim sFullFileName As String
 
         Dim sFile As String = ""
         Dim sFileType As String = ""
-        Dim sKey As String = ""
 
         Dim sTitle As String = ""  ' Track Title
         Dim sArtist As String = "" ' Track Artist
         Dim sDisc As String = ""   ' CD / Album Title
-        Dim sNumber As String = ""  ' DiscID number
 
-        Dim sT As String = ""
-        Dim sStr As String = ""
 
         BFL = ""
 
@@ -417,7 +409,7 @@ Public Class frmMAIN
                     If My.Settings.ImportAutoConvertUnderscores Then sFile = Replace(sFile, "_", " ")
                     sFileType = UCase(Mid(nItem.Extension, 2))
 
-                    If InStr(" AAC AIF AIFC AIFF AIFR AVI BIN DAT DIVX FLAC FLV GVI KAR KFN KMA KMF KOK M4A M4P MID MOV MP2 MP2A MP3 MP4 MPG MPEG OGG OTS RA RAM ST3 VOB WAV WAVE WMA WMV ZIP ", " " & sFileType & " ") Then  ' if it's not an even remotely playable file, then exit it
+                    If InStr(" " & sSupportedExtensions & " ", " " & sFileType & " ") Then  ' if it's not an even remotely playable file, then exit it
                         sFile = Mid(sFile, 1, sFile.Length - nItem.Extension.Length)
                         Select Case My.Settings.ImportTitleFormat
                             Case Is = 2
@@ -452,23 +444,23 @@ Public Class frmMAIN
                                 With System.IO.File.OpenRead(nItem.FullName)
                                     .Position = 28
                                     sArtist = ""
-                                    mFiles = 1
+                                    mPos = 1
                                     Do
                                         mTemp = .ReadByte
                                         If mTemp = 0 Then Exit Do
                                         sArtist = sArtist & Chr(mTemp)
-                                        mFiles = mFiles + 1
-                                    Loop Until mFiles > 64
+                                        mPos = mPos + 1
+                                    Loop Until mPos > 64
                                     sArtist = Trim(sArtist)
                                     .Position = 92
                                     sTitle = ""
-                                    mFiles = 1
+                                    mPos = 1
                                     Do
                                         mTemp = .ReadByte
                                         If mTemp = 0 Then Exit Do
                                         sTitle = sTitle & Chr(mTemp)
-                                        mFiles = mFiles + 1
-                                    Loop Until mFiles > 64
+                                        mPos = mPos + 1
+                                    Loop Until mPos > 64
                                     sTitle = Trim(sTitle)
                                     .Close()
                                 End With
@@ -482,64 +474,60 @@ Public Class frmMAIN
 
                                 Select Case My.Settings.ImportTitleFormat
                                     Case Is = 4
-                                        For mFiles = Len(sFile) - 1 To 2 Step -1
-                                            If Mid(sFile, CInt(mFiles), 1) = " " Then Exit For
+                                        For mPos = Len(sFile) - 1 To 2 Step -1
+                                            If Mid(sFile, mPos, 1) = " " Then Exit For
                                         Next
                                         ' Format 4: the disc is the last space-separated word,
                                         ' e.g. "Song - Singer SC1234" gives disc "SC1234" and
                                         ' leaves "Song - Singer".
-                                        sDisc = Trim(Mid(sFile, CInt(mFiles + 1), CInt(Len(sFile) - mFiles)))
-                                        sNumber = Mid(sDisc, 1, 2)
+                                        sDisc = Trim(Mid(sFile, mPos + 1, Len(sFile) - mPos))
                                         If My.Settings.ImportAutoCapitalize Then sDisc = UCase(sDisc)
-                                        sFile = Trim(Mid(sFile, 1, CInt(mFiles - 1)))
+                                        sFile = Trim(Mid(sFile, 1, mPos - 1))
                                     Case Is = 3, Is = 5
-                                        For mFiles = 1 To Len(sFile) - 2
-                                            If Mid(sFile, CInt(mFiles), 3) = " - " Then Exit For
+                                        For mPos = 1 To Len(sFile) - 2
+                                            If Mid(sFile, mPos, 3) = " - " Then Exit For
                                         Next
                                         ' Formats 3 and 5: the disc is the text before the first "
                                         ' - ", e.g. "SC1234 - Singer - Song".
-                                        sDisc = Trim(Mid(sFile, 1, CInt(mFiles)))
-                                        sNumber = Mid(sDisc, 1, 2)
+                                        sDisc = Trim(Mid(sFile, 1, mPos))
                                         If My.Settings.ImportAutoCapitalize Then sDisc = UCase(sDisc)
-                                        sFile = Trim(Mid(sFile, CInt(mFiles + 3)))
+                                        sFile = Trim(Mid(sFile, mPos + 3))
                                     Case Is = 6
-                                        For mFiles = Len(sFile) - 2 To 1 Step -1
-                                            If Mid(sFile, CInt(mFiles), 3) = " - " Then Exit For
+                                        For mPos = Len(sFile) - 2 To 1 Step -1
+                                            If Mid(sFile, mPos, 3) = " - " Then Exit For
                                         Next
                                         ' Format 6: the disc is the text after the last " - ",
                                         ' e.g. "Singer - Song - SC1234".
-                                        sDisc = Trim(Mid(sFile, CInt(mFiles + 3), CInt(Len(sFile) - (mFiles + 2))))
-                                        sNumber = Mid(sDisc, 1, 2)
+                                        sDisc = Trim(Mid(sFile, mPos + 3, Len(sFile) - (mPos + 2)))
                                         If My.Settings.ImportAutoCapitalize Then sDisc = UCase(sDisc)
-                                        sFile = Trim(Mid(sFile, 1, CInt(mFiles - 1)))
+                                        sFile = Trim(Mid(sFile, 1, mPos - 1))
 
                                     Case Is = 8
-                                        For mFiles = 2 To Len(sFile) - 1
-                                            If Mid(sFile, CInt(mFiles), 1) = " " Then Exit For
+                                        For mPos = 2 To Len(sFile) - 1
+                                            If Mid(sFile, mPos, 1) = " " Then Exit For
                                         Next
                                         ' Format 8: the disc is the first space-separated word,
                                         ' e.g. "SC1234 Singer - Song".
-                                        sDisc = Trim(Mid(sFile, 1, CInt(mFiles - 1)))
-                                        sNumber = Mid(sDisc, 1, 2)
+                                        sDisc = Trim(Mid(sFile, 1, mPos - 1))
                                         If My.Settings.ImportAutoCapitalize Then sDisc = UCase(sDisc)
-                                        sFile = Trim(Mid(sFile, CInt(mFiles + 1)))
+                                        sFile = Trim(Mid(sFile, mPos + 1))
                                 End Select
 
                                 ' After any disc part is removed, exactly one " - " should remain.
                                 ' FormatCheck has already required it.
-                                For mFiles = 1 To Len(sFile) - 2
-                                    If Mid(sFile, CInt(mFiles), 3) = " - " Then Exit For
+                                For mPos = 1 To Len(sFile) - 2
+                                    If Mid(sFile, mPos, 3) = " - " Then Exit For
                                 Next
 
                                 Select Case My.Settings.ImportTitleFormat
                                     ' Formats 1, 4 and 5 put the title before the separator. All
                                     ' other formats put the artist first.
                                     Case Is = 1, Is = 4, Is = 5
-                                        sTitle = Trim(Mid(sFile, 1, CInt(mFiles - 1)))
-                                        sArtist = Trim(Mid(sFile, CInt(mFiles + 3)))
+                                        sTitle = Trim(Mid(sFile, 1, mPos - 1))
+                                        sArtist = Trim(Mid(sFile, mPos + 3))
                                     Case Else
-                                        sArtist = Trim(Mid(sFile, 1, CInt(mFiles - 1)))
-                                        sTitle = Trim(Mid(sFile, CInt(mFiles + 3)))
+                                        sArtist = Trim(Mid(sFile, 1, mPos - 1))
+                                        sTitle = Trim(Mid(sFile, mPos + 3))
                                 End Select
                         End Select
 
@@ -922,13 +910,13 @@ Public Class frmMAIN
         ' Rows are removed from the end backwards, so removing one never shifts rows not yet
         ' visited. A cancel keeps the removals already made.
         For X = dtFiles.Rows.Count - 1 To 0 Step -1
-            S = dtFiles.Rows(CInt(X)).Item(sSearchField)
+            S = dtFiles.Rows(X).Item(sSearchField)
             If InStr(S, sSearchText, CompareMethod.Text) <> 0 Then
-                dtFiles.RemoveFilesRow(dtFiles.Item(CInt(X)))
+                dtFiles.RemoveFilesRow(dtFiles.Item(X))
                 R += 1
             End If
             ' For example, with T = 500, X = 499 gives 1 and X = 0 gives 500.
-            ProgressBar1.Value = CInt(T - X)
+            ProgressBar1.Value = T - X
             System.Windows.Forms.Application.DoEvents()
 
             If Cancelled Then Exit For
