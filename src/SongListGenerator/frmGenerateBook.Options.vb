@@ -138,7 +138,7 @@ Partial Public Class frmGenerateBook
                 ddlDataColumn2Align.SelectedIndex = 2
                 ddlDataColumn2Width.Text = 25
                 ddlVersionsLimit.Text = 3
-            ' Trace: one page column, font 11, sort index 1, no grouping, unique songs, three
+            ' One page column, font 11, sort index 1, no grouping, unique songs, three
             ' columns Title 40 / Artist 40 / Versions 20, and a versions limit of 4.
             Case 7
                 ddlPageColumnCount.Text = 1

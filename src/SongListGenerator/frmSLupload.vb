@@ -193,8 +193,8 @@ Public Class frmSLupload
 
         Dim ZipFileLen As Long = fs.Length
         ' The buffer is sized from the stream length, so a 2048-byte zip gives indexes 0 to 2047.
-        Dim binData(CInt(ZipFileLen - 1)) As Byte
-        fs.Read(binData, 0, CInt(ZipFileLen))
+        Dim binData(ZipFileLen - 1) As Byte
+        fs.Read(binData, 0, ZipFileLen)
         fs.Close()
 
         'Having the binary data loaded into memory, cleanup temporary files

@@ -164,7 +164,7 @@ LoadLayout(Me.GetType, "Song_List_Generator.arSongBook.rpx")
 
 #Region "Format Data Fields and Headers"
         If Config.BookUseArtistGrouping = True Then
-            txtArtist.Font = New Font("Arial", CSng(Config.BookFontSize), FontStyle.Bold, GraphicsUnit.Point)
+            txtArtist.Font = New Font("Arial", Config.BookFontSize, FontStyle.Bold, GraphicsUnit.Point)
             Me.ghArtist.DataField = "Artist"
             Me.txtArtist.DataField = "Artist"
         Else
@@ -195,13 +195,13 @@ LoadLayout(Me.GetType, "Song_List_Generator.arSongBook.rpx")
         Me.txtColumnLabel2.Alignment = Config.BookDataColumn2Align
         Me.txtColumnLabel3.Alignment = Config.BookDataColumn3Align
 
-        txtColumnLabel1.Font = New Font("Arial", CSng(Config.BookFontSize), FontStyle.Italic, GraphicsUnit.Point)
-        txtColumnLabel2.Font = New Font("Arial", CSng(Config.BookFontSize), FontStyle.Italic, GraphicsUnit.Point)
-        txtColumnLabel3.Font = New Font("Arial", CSng(Config.BookFontSize), FontStyle.Italic, GraphicsUnit.Point)
+        txtColumnLabel1.Font = New Font("Arial", Config.BookFontSize, FontStyle.Italic, GraphicsUnit.Point)
+        txtColumnLabel2.Font = New Font("Arial", Config.BookFontSize, FontStyle.Italic, GraphicsUnit.Point)
+        txtColumnLabel3.Font = New Font("Arial", Config.BookFontSize, FontStyle.Italic, GraphicsUnit.Point)
 
-        txtColumn1.Font = New Font("Arial", CSng(Config.BookFontSize), FontStyle.Regular, GraphicsUnit.Point)
-        txtColumn2.Font = New Font("Arial", CSng(Config.BookFontSize), FontStyle.Regular, GraphicsUnit.Point)
-        txtColumn3.Font = New Font("Arial", CSng(Config.BookFontSize), FontStyle.Regular, GraphicsUnit.Point)
+        txtColumn1.Font = New Font("Arial", Config.BookFontSize, FontStyle.Regular, GraphicsUnit.Point)
+        txtColumn2.Font = New Font("Arial", Config.BookFontSize, FontStyle.Regular, GraphicsUnit.Point)
+        txtColumn3.Font = New Font("Arial", Config.BookFontSize, FontStyle.Regular, GraphicsUnit.Point)
 
         ' Any count other than 1, 2 or 3 leaves all three columns as laid out above.
         Select Case Config.BookDataColumnCount
@@ -299,7 +299,7 @@ LoadLayout(Me.GetType, "Song_List_Generator.arSongBook.rpx")
 
     Private Sub ar_FetchData(ByVal sender As Object, ByVal eArgs As DataDynamics.ActiveReports.ActiveReport.FetchEventArgs) Handles Me.FetchData
         ' Value must stay within the progress bar's Minimum and Maximum range.
-        Progress.ProgressBar1.Value = CInt(CurrentRecord)
+        Progress.ProgressBar1.Value = CurrentRecord
         Progress.ProgressBar1.Refresh()
         ' Lets the progress form repaint and handle a Cancel click before the flag below is read.
         System.Windows.Forms.Application.DoEvents()
@@ -311,10 +311,10 @@ LoadLayout(Me.GetType, "Song_List_Generator.arSongBook.rpx")
         ' Each fetch copies one row and moves on. When the index reaches the row count, the data
         ' ends, and an empty view ends on the first fetch.
         If CurrentRecord <> dvSongs.Count Then
-            Me.Fields("Title").Value = dvSongs.Item(CInt(CurrentRecord))("Title")
-            Me.Fields("Artist").Value = dvSongs.Item(CInt(CurrentRecord))("Artist")
-            Me.Fields("Versions").Value = dvSongs.Item(CInt(CurrentRecord))("Versions")
-            Me.Fields("DiscID").Value = dvSongs.Item(CInt(CurrentRecord))("DiscID")
+            Me.Fields("Title").Value = dvSongs.Item(CurrentRecord)("Title")
+            Me.Fields("Artist").Value = dvSongs.Item(CurrentRecord)("Artist")
+            Me.Fields("Versions").Value = dvSongs.Item(CurrentRecord)("Versions")
+            Me.Fields("DiscID").Value = dvSongs.Item(CurrentRecord)("DiscID")
 
             If Config.BookLimitVersions = True Then
                 Dim VersionCount As Integer
