@@ -301,12 +301,7 @@ Public Class frmMAIN
     End Sub
 
     Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
-        ' Mono cannot open a document by itself, so on Unix the page goes to the desktop's opener.
-        If Environment.OSVersion.Platform = PlatformID.Unix Then
-            System.Diagnostics.Process.Start("xdg-open", Application.StartupPath & "/help/index.htm")
-        Else
-            System.Diagnostics.Process.Start(Application.StartupPath & "\help\index.htm")
-        End If
+        OpenWithDesktop(IO.Path.Combine(Application.StartupPath, "help", "index.htm"))
     End Sub
 
     Private Sub cmdAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAbout.Click

@@ -276,13 +276,8 @@ Public Class frmSLupload
    
     Private Sub cmdPurchaseSubscription_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPurchaseSubscription.Click
 
-        ' Opens the pricing page in the default browser and leaves this dialog open. Mono cannot
-        ' open an address by itself, so on Unix it goes to the desktop's opener.
-        If Environment.OSVersion.Platform = PlatformID.Unix Then
-            System.Diagnostics.Process.Start("xdg-open", "http://www.karaokebookshelf.example/pricing.aspx")
-        Else
-            System.Diagnostics.Process.Start("http://www.karaokebookshelf.example/pricing.aspx")
-        End If
+        ' Opens the pricing page in the default browser and leaves this dialog open.
+        OpenWithDesktop("http://www.karaokebookshelf.example/pricing.aspx")
 
     End Sub
 

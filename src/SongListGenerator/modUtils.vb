@@ -15,6 +15,16 @@ Module modUtils
         response.Close()
     End Function
 
+    'Opens a document or web address with the desktop's handler. Mono cannot open one by itself,
+    'so on Unix it goes to the desktop's opener.
+    Public Sub OpenWithDesktop(ByVal Target As String)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", Target)
+        Else
+            Process.Start(Target)
+        End If
+    End Sub
+
     'The folder for temporary files, without a trailing separator, so callers can write
     'TempPath & "\" & FileName.
     Public ReadOnly Property TempPath() As String
