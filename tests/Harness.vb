@@ -76,9 +76,15 @@ Friend Module Harness
         End SyncLock
     End Sub
 
-    ''' <summary>The next file or folder dialog is answered OK with this path.</summary>
-    Friend Sub ChooseFile(ByVal fileName As String)
-        Expect(Of Form)(Sub(f) AcceptCommonDialog(f, fileName))
+    ''' <summary>
+    ''' The next file or folder dialog is answered OK with this path; with asNobody, file access is
+    ''' nobody's from then on, once the dialog, which may open in a folder of root's, is answered.
+    ''' </summary>
+    Friend Sub ChooseFile(ByVal fileName As String, Optional ByVal asNobody As Boolean = False)
+        Expect(Of Form)(Sub(f)
+                            AcceptCommonDialog(f, fileName)
+                            If asNobody Then FileAccessAsNobody()
+                        End Sub)
     End Sub
 
     Private Sub AcceptCommonDialog(ByVal f As Form, ByVal fileName As String)

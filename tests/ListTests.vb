@@ -32,11 +32,8 @@ Public Class ListTests
         Assert.Equal({"Mamma Mia", "Waterloo"}, GridColumn(main, 1))
 
         ' A folder of root's, where nobody may write.
-        ChooseFile(Path.Combine(NewFolder(), "list.slg"))
-        OnUI(Sub()
-                 FileAccessAsNobody()
-                 main.menuSaveSLG.PerformClick()
-             End Sub)
+        ChooseFile(Path.Combine(NewFolder(), "list.slg"), asNobody:=True)
+        OnUI(Sub() main.menuSaveSLG.PerformClick())
         Assert.Equal("An error occurred while saving the list.  The operation could not complete.", Messages.Last())
         Assert.False(main.panelProgress.Visible)
         Assert.True(main.ToolStrip1.Enabled)
@@ -65,11 +62,8 @@ Public Class ListTests
         ' A folder of root's, where nobody may write.
         main = StartMain()
         AddSongs(main, "Queen", "Bohemian Rhapsody", "SC1")
-        ChooseFile(Path.Combine(folder, "other.csv"))
-        OnUI(Sub()
-                 FileAccessAsNobody()
-                 main.cmdExportCSV.PerformClick()
-             End Sub)
+        ChooseFile(Path.Combine(folder, "other.csv"), asNobody:=True)
+        OnUI(Sub() main.cmdExportCSV.PerformClick())
         Assert.Equal({"An error occured while exporting to CSV.  The operation could not complete."}, Messages)
         Assert.True(main.ToolStrip1.Enabled)
     End Sub
